@@ -1,0 +1,13 @@
+#Region "Namespaces"
+
+Imports System.Security
+
+#End Region
+
+Partial Public Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "Variables"
+
+#End Region
+End Class
