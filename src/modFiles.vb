@@ -52,22 +52,17 @@ Module modFiles
     End Enum
 
     'Get/Set Attributes
-    Private Declare Function GetAttributes Lib "kernel32" Alias "GetFileAttributesA" (ByVal lpSpec As String) As Integer
     Private Declare Function SetAttributes Lib "kernel32" Alias "SetFileAttributesA" (ByVal lpSpec As String, ByVal dwAttributes As Integer) As Integer
     'SHFileOperation, SHEmptyRecycleBin
     Private Declare Function SHFileOperation Lib "Shell32.dll" Alias "SHFileOperationA" (ByRef lpFileOp As SHFILEOPSTRUCT) As Integer
     Private Declare Function SHEmptyRecycleBin Lib "Shell32.dll" Alias "SHEmptyRecycleBinA" (ByVal hWnd As Integer, ByVal pszRootPath As String, ByVal dwFlags As Integer) As Integer
     'Run/Edit
     Private Declare Function ShellExecute Lib "Shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
-    'API File Exists
-    Private Declare Function PathFileExists Lib "shlwapi.dll" Alias "PathFileExistsA" (ByVal pszPath As String) As Integer
     'Search
     Private Declare Function SearchTreeForFile Lib "IMAGEHLP.DLL" (ByVal lpRootPath As String, ByVal lpInputName As String, ByVal lpOutputName As String) As Integer
     'Copy/Move
     Private Declare Function MoveFile Lib "kernel32.dll" Alias "MoveFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String) As Integer
     Private Declare Function CopyFile Lib "kernel32.dll" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Integer) As Integer
-    'Delete File
-    Private Declare Function DeleteFile Lib "kernel32.dll" Alias "DeleteFileA" (ByVal lpFileName As String) As Integer
 
     Public Function File_Download(ByRef strDownloadFile As String, ByRef strLocationToStoreFilename As String, _
                             ByVal bShowErrors As Boolean) As Boolean
@@ -371,8 +366,8 @@ L0:
     End Function
 
     Public Function File_ShortPath(ByRef strFilename As String) As String
-        'Returns only the filename
-        File_ShortPath = Mid(strFilename, InStrRev(strFilename, "\") + 1)
+        'Returns only the filename ("/" is the folder separator where Mono runs)
+        File_ShortPath = Mid(strFilename, InStrRev(Replace(strFilename, "/", "\"), "\") + 1)
     End Function
 
     Public Function File_GetPath(ByRef strFilename As String) As String

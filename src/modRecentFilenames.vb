@@ -59,6 +59,27 @@ Module modRecentFilenames
         Next c
     End Sub
 
+    ''' <summary>
+    ''' Rebuilds File > Recent Files from the settings, one entry a filename, named "RecentFilename" & N.
+    ''' </summary>
+    Public Sub RecentFilenames_Open()
+        Dim c As Integer
+        Dim strTemp As String
+        Dim mnuFilename As ToolStripMenuItem
+
+        RecentFilenames_RemoveMenus()
+
+        For c = 1 To RecentFilenames_Count()
+            strTemp = String_Clean(INI.Read("RecentFilenames", "Filename" & c, ""))
+
+            mnuFilename = New ToolStripMenuItem(strTemp)
+            mnuFilename.Name = "RecentFilename" & c
+            AddHandler mnuFilename.Click, AddressOf wndMain.RecentFilenameEvent_Click
+
+            wndMain.mnuRecentFilenames.DropDownItems.Add(mnuFilename)
+        Next c
+    End Sub
+
     Public Sub RecentFilenames_RemoveMenus()
         Try
             ' --- Clear current menus ---

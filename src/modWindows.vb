@@ -3,29 +3,6 @@
 ''' form position under the "Position" section of modMain.INI.
 ''' </summary>
 Module modWindows
-    'Functions For Windows Shell32.dll
-    Private Declare Function ShellExecute Lib "Shell32.dll" Alias "ShellExecuteA" _
-    (ByVal hWnd As Integer, ByVal lpOperation As String, _
-    ByVal lpFile As String, ByVal lpParameters As String, _
-    ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
-    'Declares ShellExecute As Function From Shell32.dll
-
-    Private Declare Function ShellAbout Lib "Shell32.dll" Alias "ShellAboutA" (ByVal hWnd As Integer, ByVal szApp As String, ByVal szOtherStuff As String, ByVal hIcon As Integer) As Integer
-    'Declares ShellAbout As Function From Shell32.dll
-
-    'Used for windows_isNetConnected
-    Private Declare Function InternetGetConnectedState Lib "wininet" (ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Boolean
-
-    'Used For windows_getCurrentUsername
-    Private Declare Function GetUserName Lib "advapi32.dll" Alias "GetUserNameA" _
-    (ByVal lpBuffer As String, ByRef nSize As Integer) As Integer
-    'Declares GetUserName As Function From Advapi32.Dll, Passes String(lpBuffer) & Integer(nSize) ByRef
-
-    'Used For windows_getCurrentPCName
-    Private Declare Function GetComputerName Lib "kernel32" Alias "GetComputerNameA" _
-    (ByVal lpBuffer As String, ByRef nSize As Integer) As Integer
-    'Declares GetComputerName As Function From Kernel32.Dll, Passes String(lpBuffer) & Integer(nSize) ByRef
-
     Enum internet_LoadStyle
         ''' <summary>
         ''' These values are passed straight to ShellExecute as nShowCmd, so they match
