@@ -27,7 +27,7 @@ fi
 
 # Mono's Clipboard.GetDataObject gives Nothing while nobody owns the X clipboard.
 if ! xclip -selection clipboard -o >/dev/null 2>&1; then
-    printf '' | xclip -selection clipboard
+    printf '' | xclip -selection clipboard >/dev/null 2>&1
 fi
 
 # The printer: CUPS with a cups-pdf queue as the default; each job becomes a PDF in ~/PDF.

@@ -582,7 +582,7 @@ loop4:
         j = 0
 
         If chkCIncludeLetters.Checked = True Then
-            Asc1 = 48
+            Asc1 = 65
             Asc2 = 122
         End If
         If chkCIncludeNumbers.Checked = True Then

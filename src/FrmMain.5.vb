@@ -572,7 +572,7 @@ CreateNewPassword:
                     If chkPickRandomWords.Checked = True Then
 
                         ' Here the result is used as a zero-based index into clsList.
-                        intRandomNumber = math_RandomNumber(clsList.Count - 1, 0, False, 20)
+                        intRandomNumber = math_RandomNumber(clsList.Count, 0, False, 20) - 1
 
                     Else
 
@@ -858,9 +858,8 @@ CreateNewPassword:
 
                 If strWord <> "" Then
 
-                    ' The last character of every stored word is removed unconditionally, so
-                    ' "cats" is listed as "cat". Loaded words are added checked.
-                    clstWords.Items.Add(Strings.Left(strWord, Len(strWord) - 1), True)
+                    ' Loaded words are added checked.
+                    clstWords.Items.Add(strWord, True)
 
                 End If
 

@@ -78,7 +78,7 @@ Public Function String_Clean(ByVal strString As String) As String
         '## Input: String
         '## Returns: Text
 
-        Dim intHalfLen As Integer = Len(strText) / 2
+        Dim intHalfLen As Integer = Len(strText) \ 2
         Dim strZ As String
         Dim strZ1 As String
         Dim strZ2 As String

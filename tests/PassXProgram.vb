@@ -37,15 +37,22 @@ Public Module PassXProgram
 
         evtStopped.Reset()
         qWork.Add(Sub()
+                      Dim wndRunPasswords As FrmPasswords = Nothing
                       Try
                           ' What Sub Main sets before it hands its arguments on.
                           strTestInfo = "Beta 1"
                           INI.Filename = PassX.My.MyProject.Application.Info.DirectoryPath & "\settings.ini"
-                          wndMain = New FrmMain
-                          wndPasswords = New FrmPasswords
+                          ' A run after the first makes the windows anew, as the module did for the first.
+                          If wndMain Is Nothing Then
+                              wndMain = New FrmMain
+                              wndPasswords = New FrmPasswords
+                          End If
+                          wndRunPasswords = wndPasswords
                           AddHandler wndMain.Shown, Sub() evtShown.Set()
                           mthMain.Invoke(Nothing, {New String() {"PassX.exe"}.Concat(strArguments).ToArray()})
                       Finally
+                          ' The process would end here; the next run must not meet this one's timers.
+                          If wndRunPasswords IsNot Nothing Then wndRunPasswords.Dispose()
                           evtStopped.Set()
                       End Try
                   End Sub)
@@ -65,10 +72,22 @@ Public Module PassXProgram
                For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
                    If frmOpen IsNot wndMain AndAlso frmOpen.Visible Then frmOpen.Close()
                Next
+               DisposeOwned(wndMain)
                wndMain.bHasChanged = False
                wndMain.Close()
            End Sub)
         If Not evtStopped.WaitOne(30000) Then Throw New TimeoutException("PassX did not close.")
+    End Sub
+
+    ''' <summary>
+    ''' Mono's closed dialogs stay owned by the window they were shown over, and let go of it when
+    ''' they are finalized, which fails once that window is gone; so they go while it is there.
+    ''' </summary>
+    Private Sub DisposeOwned(ByVal frmOwner As Form)
+        For Each frmOwned As Form In frmOwner.OwnedForms
+            DisposeOwned(frmOwned)
+            frmOwned.Dispose()
+        Next
     End Sub
 
     Public Sub Ui(ByVal actAction As Action)
@@ -80,14 +99,27 @@ Public Module PassXProgram
     End Function
 
     ''' <summary>
-    ''' Starts a call that opens a dialog; Finish waits for it to end.
+    ''' Waits until the program's timers have brought the condition about.
     ''' </summary>
-    Public Sub Begin(ByVal actAction As Action)
-        iarPending = wndMain.BeginInvoke(actAction)
+    Public Sub WaitFor(ByVal fncCondition As Func(Of Boolean))
+        Dim datEnd As Date = Now.AddSeconds(10)
+
+        Do Until Ui(fncCondition)
+            If Now > datEnd Then Throw New TimeoutException("The condition did not come about.")
+            Thread.Sleep(50)
+        Loop
     End Sub
 
-    Public Sub Finish()
-        wndMain.EndInvoke(iarPending)
+    ''' <summary>
+    ''' Starts a call that opens a dialog; Finish waits for it to end.
+    ''' </summary>
+    Public Function Begin(ByVal actAction As Action) As IAsyncResult
+        iarPending = wndMain.BeginInvoke(actAction)
+        Return iarPending
+    End Function
+
+    Public Sub Finish(Optional ByVal iarCall As IAsyncResult = Nothing)
+        wndMain.EndInvoke(If(iarCall, iarPending))
     End Sub
 
     ''' <summary>
