@@ -13,6 +13,7 @@ Public Module PassXProgram
     Private thrUi As Thread
     Private evtStopped As New ManualResetEvent(True)
     Private iarPending As IAsyncResult
+    Private ReadOnly lstShown As New List(Of Form)
 
     ''' <summary>
     ''' Closes the running program, then starts it anew with these command-line arguments, from a
@@ -68,10 +69,15 @@ Public Module PassXProgram
     ''' </summary>
     Public Sub Quit()
         If evtStopped.WaitOne(0) Then Return
+        Do While Ui(Function() Application.OpenForms.Cast(Of Form)().Any(Function(f) f IsNot wndMain AndAlso f.Visible))
+            Ui(Sub() Application.OpenForms.Cast(Of Form)().Last(Function(f) f IsNot wndMain AndAlso f.Visible).Close())
+        Loop
         Ui(Sub()
-               For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                   If frmOpen IsNot wndMain AndAlso frmOpen.Visible Then frmOpen.Close()
+               For Each frmShown As Form In lstShown.Concat({wndPasswords})
+                   DisposeOwned(frmShown)
+                   frmShown.Dispose()
                Next
+               lstShown.Clear()
                DisposeOwned(wndMain)
                wndMain.bHasChanged = False
                wndMain.Close()
@@ -80,8 +86,16 @@ Public Module PassXProgram
     End Sub
 
     ''' <summary>
-    ''' Mono's closed dialogs stay owned by the window they were shown over, and let go of it when
-    ''' they are finalized, which fails once that window is gone; so they go while it is there.
+    ''' Whether the program has ended by itself within a few seconds.
+    ''' </summary>
+    Public Function Stopped() As Boolean
+        Return evtStopped.WaitOne(10000)
+    End Function
+
+    ''' <summary>
+    ''' Mono's closed dialogs stay owned by the window that was active when they were shown, and
+    ''' let go of it when they are finalized, which fails once that window is gone; so every
+    ''' dialog that a test met goes while the program is there.
     ''' </summary>
     Private Sub DisposeOwned(ByVal frmOwner As Form)
         For Each frmOwned As Form In frmOwner.OwnedForms
@@ -131,7 +145,10 @@ Public Module PassXProgram
 
         Do
             Dim frmFound As Form = Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) tForm.IsInstanceOfType(f) AndAlso f.Visible))
-            If frmFound IsNot Nothing Then Return frmFound
+            If frmFound IsNot Nothing Then
+                lstShown.Add(frmFound)
+                Return frmFound
+            End If
             If iarPending.IsCompleted Then Return Nothing
             Thread.Sleep(50)
         Loop While Now < datEnd
