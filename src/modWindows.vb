@@ -55,7 +55,8 @@ Module modWindows
         lBufferLen = 30 'This determines the size of the space for the username.
 
         GetUserName(sBuffer, lBufferLen) 'GetUserName(lpBuffer, nSize)
-        windows_getCurrentUsername = sBuffer
+        ' nSize comes back as the name's length and its null; the null and padding are left out.
+        windows_getCurrentUsername = Left(sBuffer, lBufferLen - 1)
     End Function
 
     Function windows_getCurrentPCName() As String
@@ -67,7 +68,7 @@ Module modWindows
         lBufferLen = 30 'This determins the size of the space for the ComputerName
         ' Computer names are at most 15 characters, so 30 always fits.
         GetComputerName(sBuffer, lBufferLen) 'GetComputerName(lpBuffer, nSize)
-        windows_getCurrentPCName = sBuffer
+        windows_getCurrentPCName = Left(sBuffer, lBufferLen)
     End Function
 
     Sub windows_OpenWebsite(ByRef FormName As Form, ByRef strURLAddress As String, ByRef WindowState As internet_LoadStyle)
