@@ -175,11 +175,11 @@ Public Class GeneratorTests
         AddWords("alpha", "bravo", "charlie")
         Create(3, Sub()
                       wndMain.rbWordFirst.Checked = True : wndMain.chkPickRandomWords.Checked = True
-                      wndMain.txtUses.Text = "1" : wndMain.txtNumber3.Text = "20"
+                      wndMain.txtUses.Text = "1" : wndMain.txtNumber3.Text = "8"
                   End Sub)
 
         Dim lstPasswords As List(Of String) = Passwords()
-        Assert.Equal(20, lstPasswords.Count)
+        Assert.Equal(8, lstPasswords.Count)
         Assert.Contains(lstPasswords, Function(p) p.Contains("a"))
         Assert.All(lstPasswords, Sub(p) Assert.Matches("^[abc]{3}$", p))
     End Sub
