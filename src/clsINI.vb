@@ -3,7 +3,6 @@ Public Class clsINI
     Private strINI_Filename As String = ""
 
 
-
     Public Sub Delete()
         IO.File.Delete(strINI_Filename)
 

@@ -136,36 +136,27 @@ Module modWindowsApi
     End Function
 
     ''' <summary>
-    ''' nSize holds the buffer's size; it comes back as the name's length and null, or as the size
-    ''' needed when the buffer is too small, which returns 0.
+    ''' Fills the buffer with the name as GetUserName and GetComputerName do: nSize holds the
+    ''' buffer's size and comes back as the name's length, and its null where intNull is 1; a buffer
+    ''' too small gives 0, with nSize set to the size needed.
     ''' </summary>
-    Public Function GetUserName(ByRef lpBuffer As String, ByRef nSize As Integer) As Integer
-        Dim strName As String = Environment.UserName
-
+    Private Function api_FillName(ByRef lpBuffer As String, ByRef nSize As Integer, ByVal strName As String, ByVal intNull As Integer) As Integer
         If Len(strName) + 1 > nSize Then
             nSize = Len(strName) + 1
             Return 0
         End If
 
         api_FillBuffer(lpBuffer, strName)
-        nSize = Len(strName) + 1
+        nSize = Len(strName) + intNull
         Return 1
     End Function
 
-    ''' <summary>
-    ''' As GetUserName, but nSize comes back as the name's length without the null.
-    ''' </summary>
+    Public Function GetUserName(ByRef lpBuffer As String, ByRef nSize As Integer) As Integer
+        Return api_FillName(lpBuffer, nSize, Environment.UserName, 1)
+    End Function
+
     Public Function GetComputerName(ByRef lpBuffer As String, ByRef nSize As Integer) As Integer
-        Dim strName As String = Environment.MachineName
-
-        If Len(strName) + 1 > nSize Then
-            nSize = Len(strName) + 1
-            Return 0
-        End If
-
-        api_FillBuffer(lpBuffer, strName)
-        nSize = Len(strName)
-        Return 1
+        Return api_FillName(lpBuffer, nSize, Environment.MachineName, 0)
     End Function
 
     ''' <summary>
