@@ -12,21 +12,25 @@ Public Class GeneratorTests
     ''' <summary>
     ''' Fills the fields of the tab and presses Create.
     ''' </summary>
+    Private Function FillAndCreate(ByVal intTab As Integer, ByVal actFill As Action) As Action
+        Return Sub()
+                   wndMain.tcOptions.SelectedIndex = intTab
+                   actFill()
+                   wndMain.bCreate.PerformClick()
+               End Sub
+    End Function
+
     Private Sub Create(ByVal intTab As Integer, ByVal actFill As Action)
-        Ui(Sub()
-               wndMain.tcOptions.SelectedIndex = intTab
-               actFill()
-               wndMain.bCreate.PerformClick()
-           End Sub)
+        Ui(FillAndCreate(intTab, actFill))
     End Sub
 
-    Private Function CreateMessage(ByVal intTab As Integer, ByVal actFill As Action) As String
-        Return Message(Sub()
-                           wndMain.tcOptions.SelectedIndex = intTab
-                           actFill()
-                           wndMain.bCreate.PerformClick()
-                       End Sub)
-    End Function
+    ''' <summary>
+    ''' Creates as Create does, and checks that the generator shows its message and adds nothing.
+    ''' </summary>
+    Private Sub AssertRefused(ByVal strMessage As String, ByVal intTab As Integer, ByVal actFill As Action)
+        Assert.StartsWith(strMessage, Message(FillAndCreate(intTab, actFill)))
+        Assert.Empty(Passwords())
+    End Sub
 
     Private Sub AddWords(ByVal ParamArray strWords As String())
         Ui(Sub()
@@ -62,13 +66,10 @@ Public Class GeneratorTests
     <InlineData("3", "11", "2", "5", "The number of number combinations you want to use is higher")>
     <InlineData("3", "3", "2", "61", "The number of passwords you want to create is higher")>
     Public Sub BuildFromRandomRefusesBadInput(ByVal strLetters As String, ByVal strNumbers As String, ByVal strGroup As String, ByVal strCount As String, ByVal strMessage As String)
-        Dim strShown As String = CreateMessage(0, Sub()
-                                                      wndMain.txtNonNumeric.Text = strLetters : wndMain.txtNumeric.Text = strNumbers
-                                                      wndMain.txtGroup.Text = strGroup : wndMain.txtNumber.Text = strCount
-                                                  End Sub)
-
-        Assert.StartsWith(strMessage, strShown)
-        Assert.Empty(Passwords())
+        AssertRefused(strMessage, 0, Sub()
+                                         wndMain.txtNonNumeric.Text = strLetters : wndMain.txtNumeric.Text = strNumbers
+                                         wndMain.txtGroup.Text = strGroup : wndMain.txtNumber.Text = strCount
+                                     End Sub)
     End Sub
 
     <Theory>
@@ -95,13 +96,10 @@ Public Class GeneratorTests
     <InlineData("8", "61", "The number of passwords you want to create is higher")>
     <InlineData("8", "6", "You have not selected either letters or numbers")>
     Public Sub BuildFromSettingsRefusesBadInput(ByVal strLength As String, ByVal strCount As String, ByVal strMessage As String)
-        Dim strShown As String = CreateMessage(1, Sub()
-                                                      wndMain.txtLength.Text = strLength : wndMain.txtNumber4.Text = strCount
-                                                      wndMain.chkCIncludeLetters.Checked = False
-                                                  End Sub)
-
-        Assert.StartsWith(strMessage, strShown)
-        Assert.Empty(Passwords())
+        AssertRefused(strMessage, 1, Sub()
+                                         wndMain.txtLength.Text = strLength : wndMain.txtNumber4.Text = strCount
+                                         wndMain.chkCIncludeLetters.Checked = False
+                                     End Sub)
     End Sub
 
     <Theory>
@@ -143,13 +141,10 @@ Public Class GeneratorTests
     <InlineData("aabbcc", "4", "2", "When you use non duplicate characters")>
     <InlineData("abcdef", "6", "2", "You have specified to use more characters than")>
     Public Sub BuildFromStringRefusesBadInput(ByVal strString As String, ByVal strChars As String, ByVal strCount As String, ByVal strMessage As String)
-        Dim strShown As String = CreateMessage(2, Sub()
-                                                      wndMain.txtString.Text = strString : wndMain.txtNumofChars.Text = strChars
-                                                      wndMain.txtNumber2.Text = strCount : wndMain.chkUseDuplicates.Checked = False
-                                                  End Sub)
-
-        Assert.StartsWith(strMessage, strShown)
-        Assert.Empty(Passwords())
+        AssertRefused(strMessage, 2, Sub()
+                                         wndMain.txtString.Text = strString : wndMain.txtNumofChars.Text = strChars
+                                         wndMain.txtNumber2.Text = strCount : wndMain.chkUseDuplicates.Checked = False
+                                     End Sub)
     End Sub
 
     <Theory>
@@ -193,12 +188,9 @@ Public Class GeneratorTests
     <InlineData(3, "1", "61", "The number of passwords you want to create is higher")>
     Public Sub BuildFromWordsRefusesBadInput(ByVal intWords As Integer, ByVal strUses As String, ByVal strCount As String, ByVal strMessage As String)
         AddWords({"alpha", "bravo", "charlie"}.Take(intWords).ToArray())
-        Dim strShown As String = CreateMessage(3, Sub()
-                                                      wndMain.txtUses.Text = strUses : wndMain.txtNumber3.Text = strCount
-                                                  End Sub)
-
-        Assert.StartsWith(strMessage, strShown)
-        Assert.Empty(Passwords())
+        AssertRefused(strMessage, 3, Sub()
+                                         wndMain.txtUses.Text = strUses : wndMain.txtNumber3.Text = strCount
+                                     End Sub)
     End Sub
 
     <Fact>
