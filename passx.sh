@@ -32,9 +32,9 @@ fi
 
 # The printer: CUPS with a cups-pdf queue as the default; each job becomes a PDF in ~/PDF.
 if command -v lpadmin >/dev/null && [ "$(id -u)" = 0 ]; then
-    if ! lpstat -r >/dev/null 2>&1; then
+    if ! lpstat -r 2>/dev/null | grep -q "scheduler is running"; then
         cupsd
-        for _ in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+        for _ in $(seq 20); do lpstat -r 2>/dev/null | grep -q "scheduler is running" && break; sleep 0.5; done
     fi
     if ! lpstat -d 2>/dev/null | grep -q ': PDF$'; then
         lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_noopt.ppd 2>/dev/null
