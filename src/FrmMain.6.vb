@@ -345,6 +345,7 @@ Partial Public Class FrmMain
         Dim wndAdd As New FrmAdd
 
         wndAdd.ShowDialog()
+        wndAdd.Dispose()
         wndAdd = Nothing
 
     End Sub
@@ -466,6 +467,7 @@ Partial Public Class FrmMain
         Dim frmNew As New FrmUpdates
 
         frmNew.ShowDialog()
+        frmNew.Dispose()
         frmNew = Nothing
 
     End Sub
@@ -476,6 +478,7 @@ Partial Public Class FrmMain
         Dim frmNew As New FrmAbout
 
         frmNew.ShowDialog()
+        frmNew.Dispose()
         frmNew = Nothing
 
     End Sub
@@ -697,6 +700,7 @@ Partial Public Class FrmMain
         Dim frmNew As New FrmPreferences
 
         frmNew.ShowDialog()
+        frmNew.Dispose()
         frmNew = Nothing
 
     End Sub
@@ -970,6 +974,7 @@ Partial Public Class FrmMain
         Dim wndNew As New FrmInsert
 
         wndNew.ShowDialog()
+        wndNew.Dispose()
         wndNew = Nothing
 
     End Sub
@@ -1024,6 +1029,7 @@ Partial Public Class FrmMain
         Dim wndView As New FrmStrings
 
         wndView.ShowDialog()
+        wndView.Dispose()
         wndView = Nothing
 
     End Sub

@@ -160,6 +160,11 @@ Public Class FrmPasswords
         ' off at the bottom margin.
         Dim sizeFullView As New SizeF(e.MarginBounds.Width, e.MarginBounds.Height - oPrintFont.GetHeight(e.Graphics))
         strf.Trimming = StringTrimming.Word
+        ' Mono lays printed text out in points whatever the PageUnit but clips in the PageUnit;
+        ' points scaled to hundredths of an inch, the printer's own unit, keep the two together.
+        ' The Transform is assigned, not scaled, as one Graphics may serve every page.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
         ' MeasureString reports in intCharFit how many characters fit on this page, with
         ' whole-word trimming, and only that many are drawn.
         e.Graphics.MeasureString(strStringPrint, oPrintFont, sizeFullView, strf, intCharFit, intLineFit)

@@ -233,6 +233,22 @@ Public Class GeneratorTests
     End Sub
 
     <Fact>
+    Public Sub AClosedDialogAndItsMessageBoxAreFreedWhileTheProgramRuns()
+        Ui(Sub() wndMain.tcOptions.SelectedIndex = 3)
+        Dim iarAdd As IAsyncResult = Begin(Sub() wndMain.bAdd.PerformClick())
+        Dim wndAdd As FrmAdd = Opened(Of FrmAdd)()
+        Dim strRefused As String = Message(Sub() wndAdd.bAdd.PerformClick())
+        Ui(Sub() wndAdd.bClose.PerformClick())
+        Finish(iarAdd)
+        wndAdd = Nothing
+
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Assert.StartsWith("You have not entered a word to be added to the list.", strRefused)
+        Assert.True(Ui(Function() wndMain.Visible))
+    End Sub
+
+    <Fact>
     Public Sub PasswordsWindowListsCopiesAndClearsThePasswords()
         Create(1, Sub()
                       wndMain.txtLength.Text = "6" : wndMain.txtNumber4.Text = "2"

@@ -13,7 +13,6 @@ Public Module PassXProgram
     Private thrUi As Thread
     Private evtStopped As New ManualResetEvent(True)
     Private iarPending As IAsyncResult
-    Private ReadOnly lstShown As New List(Of Form)
 
     ''' <summary>
     ''' Closes the running program, then starts it anew with these command-line arguments, from a
@@ -73,12 +72,6 @@ Public Module PassXProgram
             Ui(Sub() Application.OpenForms.Cast(Of Form)().Last(Function(f) f IsNot wndMain AndAlso f.Visible).Close())
         Loop
         Ui(Sub()
-               For Each frmShown As Form In lstShown.Concat({wndPasswords})
-                   DisposeOwned(frmShown)
-                   frmShown.Dispose()
-               Next
-               lstShown.Clear()
-               DisposeOwned(wndMain)
                wndMain.bHasChanged = False
                wndMain.Close()
            End Sub)
@@ -91,18 +84,6 @@ Public Module PassXProgram
     Public Function Stopped() As Boolean
         Return evtStopped.WaitOne(10000)
     End Function
-
-    ''' <summary>
-    ''' Mono's closed dialogs stay owned by the window that was active when they were shown, and
-    ''' let go of it when they are finalized, which fails once that window is gone; so every
-    ''' dialog that a test met goes while the program is there.
-    ''' </summary>
-    Private Sub DisposeOwned(ByVal frmOwner As Form)
-        For Each frmOwned As Form In frmOwner.OwnedForms
-            DisposeOwned(frmOwned)
-            frmOwned.Dispose()
-        Next
-    End Sub
 
     Public Sub Ui(ByVal actAction As Action)
         wndMain.Invoke(actAction)
@@ -145,10 +126,7 @@ Public Module PassXProgram
 
         Do
             Dim frmFound As Form = Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) tForm.IsInstanceOfType(f) AndAlso f.Visible))
-            If frmFound IsNot Nothing Then
-                lstShown.Add(frmFound)
-                Return frmFound
-            End If
+            If frmFound IsNot Nothing Then Return frmFound
             If iarPending.IsCompleted Then Return Nothing
             Thread.Sleep(50)
         Loop While Now < datEnd

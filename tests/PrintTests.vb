@@ -34,13 +34,16 @@ Public Class PrintTests
     End Function
 
     <Fact>
-    Public Sub PrintWritesTheCheckedPasswordsEachTime()
-        Ui(Sub()
-               wndMain.tcOptions.SelectedIndex = 1
-               wndMain.txtLength.Text = "10" : wndMain.txtNumber4.Text = "20"
-               wndMain.bCreate.PerformClick()
-           End Sub)
-        WaitFor(Function() wndMain.bPasswords.Enabled)
+    Public Sub PrintWritesEveryCheckedPasswordOverPagesEachTime()
+        For intRun As Integer = 1 To 2
+            Ui(Sub()
+                   wndMain.tcOptions.SelectedIndex = 1
+                   wndMain.txtLength.Text = "10" : wndMain.txtNumber4.Text = "60"
+                   wndMain.bCreate.PerformClick()
+               End Sub)
+            Dim intCount As Integer = 60 * intRun
+            WaitFor(Function() wndMain.bPasswords.Enabled AndAlso wndPasswords.clstPasswords.Items.Count = intCount)
+        Next
         Dim iarShow As IAsyncResult = Begin(Sub() wndMain.bPasswords.PerformClick())
         Opened(Of FrmPasswords)()
         WaitFor(Function() wndPasswords.bPrint.Enabled)
@@ -48,7 +51,7 @@ Public Class PrintTests
 
         Dim strNothing As String = Message(Sub() wndPasswords.bPrint.PerformClick())
         Ui(Sub()
-               For intIndex As Integer = 1 To 19
+               For intIndex As Integer = 1 To 119
                    wndPasswords.clstPasswords.SetItemChecked(intIndex, True)
                Next
            End Sub)
@@ -59,12 +62,13 @@ Public Class PrintTests
 
         Assert.StartsWith("You have not checked any passwords in the list.", strNothing)
         For Each strText As String In {strFirst, strSecond}
-            Assert.Contains("Passwords saved: 19", strText)
+            Assert.Contains("Passwords saved: 119", strText)
             Assert.Contains("Passwords created by: " & Environment.UserName & vbLf, strText)
             Assert.Contains("Passwords created with: PassX", strText)
+            Assert.True(strText.Split(ControlChars.FormFeed).Length > 2, "The list fits on one page.")
             Assert.DoesNotContain(strPasswords(0), strText)
-            For intIndex As Integer = 1 To 19
-                Assert.Contains("Password " & intIndex.ToString("00") & ": " & strPasswords(intIndex), strText)
+            For intIndex As Integer = 1 To 119
+                Assert.Single(Text.RegularExpressions.Regex.Matches(strText, Text.RegularExpressions.Regex.Escape("Password " & intIndex.ToString("000") & ": " & strPasswords(intIndex))))
             Next
         Next
     End Sub
