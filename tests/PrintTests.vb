@@ -38,7 +38,8 @@ Public Class PrintTests
         For intRun As Integer = 1 To 2
             Ui(Sub()
                    wndMain.tcOptions.SelectedIndex = 1
-                   wndMain.txtLength.Text = "10" : wndMain.txtNumber4.Text = "60"
+                   ' Uppercase only: the PDF's text gives lowercase ligatures such as fl as other characters.
+                   wndMain.txtLength.Text = "10" : wndMain.txtNumber4.Text = "60" : wndMain.rbChrsUppercase.Checked = True
                    wndMain.bCreate.PerformClick()
                End Sub)
             Dim intCount As Integer = 60 * intRun
