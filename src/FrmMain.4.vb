@@ -38,6 +38,9 @@ Partial Public Class FrmMain
                 RecentFilenames_Remove(CType(ind, Integer))
             End If
         Catch ex As Exception
+            strMessage = "An error occured while while trying to open." & ControlChars.NewLine & ControlChars.NewLine
+            strMessage = strMessage & "This function will not continue." & ControlChars.NewLine
+            MsgBox(strMessage, MsgBoxStyle.Exclamation, "Open Error")
         End Try
     End Sub
 #End Region
@@ -308,6 +311,7 @@ Partial Public Class FrmMain
         Dim x, y, z, p As Integer
         Dim i, j, k, l, m As Integer
         Dim b, c, n As Integer
+        Dim intTries As Integer
         Dim strPassword, strChars, strNumbers As String
         Dim strError As String
 
@@ -347,7 +351,7 @@ Partial Public Class FrmMain
             Exit Sub
         End If
 
-        If Not IsNumeric(txtNonNumeric.Text) Or Not IsNumeric(txtNumeric.Text) Or Not IsNumeric(txtGroup.Text) Or Not IsNumeric(txtNumber.Text) Then
+        If Not math_isInteger(txtNonNumeric.Text) Or Not math_isInteger(txtNumeric.Text) Or Not math_isInteger(txtGroup.Text) Or Not math_isInteger(txtNumber.Text) Then
             strError = "Please check the values you have specified as one of them is not numeric." & ControlChars.NewLine & _
                        ControlChars.NewLine
             strError = strError & "This function will not continue." & ControlChars.NewLine
@@ -487,8 +491,13 @@ loop4:
                         wndPasswords.clstPasswords.Items.Add(strPassword, False)
                     End If
                 Else
+                    ' The values may allow fewer different passwords than were asked for, so a
+                    ' long run of repeats ends in the error below.
+                    intTries += 1
+                    If intTries = 1000 Then Throw New InvalidOperationException("No new password was found.")
                     GoTo restart
                 End If
+                intTries = 0
 
                 pbProgress.Value = a
                 sblStatus.Text = "Status:  " & CType(a, String) & " password(s) created."
@@ -510,6 +519,7 @@ loop4:
     Public Sub wndBuildFromSettings()
         Dim x, y, n As Integer
         Dim i, j, l As Integer
+        Dim intTries As Integer
         Dim strPassword, strError As String
         Dim Asc1, Asc2 As Integer
 
@@ -529,7 +539,7 @@ loop4:
             Exit Sub
         End If
 
-        If Not IsNumeric(txtLength.Text) Or Not IsNumeric(txtNumber4.Text) Then
+        If Not math_isInteger(txtLength.Text) Or Not math_isInteger(txtNumber4.Text) Then
             strError = "Please check the values you have specified as one of them is not numeric." & ControlChars.NewLine & _
                        ControlChars.NewLine
             strError = strError & "This function will not continue." & ControlChars.NewLine
@@ -619,8 +629,13 @@ loop1:
                         wndPasswords.clstPasswords.Items.Add(strPassword, False)
                     End If
                 Else
+                    ' The values may allow fewer different passwords than were asked for, so a
+                    ' long run of repeats ends in the error below.
+                    intTries += 1
+                    If intTries = 1000 Then Throw New InvalidOperationException("No new password was found.")
                     GoTo restart
                 End If
+                intTries = 0
 
                 pbProgress.Value = y
                 sblStatus.Text = "Status:  " & CType(y, String) & " password(s) created."

@@ -24,6 +24,7 @@ Partial Public Class FrmMain
         Dim intNumberofPasswords As Integer
         Dim intRandomNumber As Integer
         Dim intCount As Integer
+        Dim intTries As Integer
 
         Dim strError As String
         Dim strCharacter As String
@@ -73,7 +74,7 @@ Partial Public Class FrmMain
 
             Exit Sub
 
-        ElseIf Not IsNumeric(txtNumofChars.Text) Or Not IsNumeric(txtNumber2.Text) Then
+        ElseIf Not math_isInteger(txtNumofChars.Text) Or Not math_isInteger(txtNumber2.Text) Then
 
             strError = "Please check the values you have specified as one of them is not numeric." & _
             ControlChars.NewLine _
@@ -202,7 +203,8 @@ Partial Public Class FrmMain
             End If
 
             ' intPreviousLetter is not reset between passwords. The first character of a password
-            ' can't come from the same position as the last character of the previous one.
+            ' can't come from the same position as the last character of the previous one, unless
+            ' the string has only that one.
             intPreviousLetter = 0
 
 #End Region
@@ -236,9 +238,9 @@ CreateNewPassword:
 
                                 ' Spaces and tabs are never taken, and neither is the position
                                 ' just used, though the same character may still come from another
-                                ' position.
+                                ' position. A string with one character beside spaces has no other.
                                 If strCharacter = " " OrElse strCharacter = ControlChars.Tab Then Continue Do
-                                If intRandomNumber <> intPreviousLetter Then Exit Do
+                                If intRandomNumber <> intPreviousLetter OrElse Len(Trim(strString)) < 2 Then Exit Do
 
                             Loop
 
@@ -268,7 +270,7 @@ CreateNewPassword:
                                     strCharacter = Mid$(strString, intRandomNumber, 1)
 
                                     If strCharacter = " " OrElse strCharacter = ControlChars.Tab Then Continue Do
-                                    If intRandomNumber <> intPreviousLetter Then Exit Do
+                                    If intRandomNumber <> intPreviousLetter OrElse Len(Trim(strString)) < 2 Then Exit Do
 
                                 Loop
 
@@ -356,9 +358,15 @@ CreateNewPassword:
 
                 Else
 
+                    ' The values may allow fewer different passwords than were asked for, so a
+                    ' long run of repeats ends in the error below.
+                    intTries += 1
+                    If intTries = 1000 Then Throw New InvalidOperationException("No new password was found.")
                     GoTo CreateNewPassword
 
                 End If
+
+                intTries = 0
 
 #End Region
 
@@ -408,6 +416,7 @@ CreateNewPassword:
         Dim intPreviousWord As Integer
         Dim intRandomNumber As Integer
         Dim intCount As Integer
+        Dim intTries As Integer
 
         Dim strError As String
         Dim strCharacter As String
@@ -473,7 +482,7 @@ CreateNewPassword:
 
             Exit Sub
 
-        ElseIf Not IsNumeric(txtUses.Text) Or Not IsNumeric(txtNumber3.Text) Then
+        ElseIf Not math_isInteger(txtUses.Text) Or Not math_isInteger(txtNumber3.Text) Then
 
             strError = "Please check the values you have specified as one of them is not numeric." & _
             ControlChars.NewLine _
@@ -550,7 +559,8 @@ CreateNewPassword:
             End If
 
             ' intPreviousWord holds the last letter position drawn in random-letter mode. It is
-            ' kept across words and passwords, so two draws in a row never take the same position.
+            ' kept across words and passwords, so two draws in a row never take the same position
+            ' but in a one-letter word.
             intPreviousWord = 0
 
 #End Region
@@ -560,7 +570,7 @@ CreateNewPassword:
             For intCreate = 1 To intNumberofPasswords
 
 ' The GoTo below returns here without advancing intCreate, so each slot ends with one new
-' password.
+' password, or the run ends in an error.
 CreateNewPassword:
 
                 strPassword = ""
@@ -606,10 +616,10 @@ CreateNewPassword:
                                 ' Here the result is used as a 1-based position for Mid$.
                                 ' Positions can repeat within a word as long as they are not
                                 ' adjacent draws, so 3 uses of a 2-letter word gives letters like
-                                ' 1, 2, 1.
+                                ' 1, 2, 1. A one-letter word has only its one position.
                                 intRandomNumber = math_RandomNumber(Len(strList), 0, False, 20)
 
-                            Loop Until intRandomNumber <> intPreviousWord
+                            Loop Until intRandomNumber <> intPreviousWord OrElse Len(strList) < 2
 
                             intPreviousWord = intRandomNumber
 
@@ -655,9 +665,15 @@ CreateNewPassword:
 
                 Else
 
+                    ' The values may allow fewer different passwords than were asked for, so a
+                    ' long run of repeats ends in the error below.
+                    intTries += 1
+                    If intTries = 1000 Then Throw New InvalidOperationException("No new password was found.")
                     GoTo CreateNewPassword
 
                 End If
+
+                intTries = 0
 
 #End Region
 
@@ -722,7 +738,7 @@ CreateNewPassword:
     ''' </summary>
     Public Sub wndOpenRecentFilename(ByVal intNumber As Integer)
 
-        Dim strFile As String = INI.Read("RecentFilenames", "Filename" & intNumber, "")
+        Dim strFile As String = String_Clean(INI.Read("RecentFilenames", "Filename" & intNumber, ""))
 
         If File_Exists(strFile) = False Then
 
@@ -740,7 +756,8 @@ CreateNewPassword:
 
         End If
 
-        ' A value ending in Chr(0) has that character dropped before it is compared and opened.
+        ' A value that still ends in Chr(0) has that character dropped too before it is compared
+        ' and opened.
         If Asc(Strings.Right(strFile, 1)) = 0 Then
 
             strFile = Strings.Left(strFile, Len(strFile) - 1)

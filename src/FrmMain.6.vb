@@ -129,6 +129,8 @@ Partial Public Class FrmMain
 
         Catch ex As Exception
 
+            ' A failed write of the header leaves file number 1 open, which would fail later saves.
+            FileClose(1)
             strMsg = "There was an error while trying to save the file." & vbNewLine & vbNewLine
             strMsg &= "This function will not continue." & vbNewLine
 
@@ -353,12 +355,14 @@ Partial Public Class FrmMain
     Private Sub bClear_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bClear.Click
 
         clstWords.Items.Clear()
+        Call wndDocumentChanged()
 
     End Sub
 
     Private Sub bRemove_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bRemove.Click
 
         Call List_RemoveItem(clstWords)
+        Call wndDocumentChanged()
 
     End Sub
 
@@ -565,7 +569,8 @@ Partial Public Class FrmMain
                 End If
 
                 Call wndSaveDocument(strFilename)
-                Call RecentFilenames_Save(strFilename)
+                ' wndSaveDocument sets strOpenFilename only when the save succeeded.
+                If strOpenFilename = strFilename Then Call RecentFilenames_Save(strFilename)
 
             End With
 

@@ -87,6 +87,8 @@ Public Class FrmPasswords
             FileClose(1)
         Catch ex As Exception
             Dim strError As String
+            ' A failed write leaves file number 1 open, which would lock the file and fail later saves.
+            FileClose(1)
             strError = "An error occured while while trying to save." & vbNewLine & vbNewLine
             strError &= "This function will not continue." & vbNewLine
             MsgBox(strError, MsgBoxStyle.Exclamation, "Save Error")

@@ -86,7 +86,7 @@ Public Class FrmPreferences
         End If
 
         ' Focus always returns to txtLetters, whichever field failed.
-        If IsNumeric(txtLetters.Text) = False Or IsNumeric(txtNumbers.Text) = False Or IsNumeric(txtPasswords.Text) = False Then
+        If math_isInteger(txtLetters.Text) = False Or math_isInteger(txtNumbers.Text) = False Or math_isInteger(txtPasswords.Text) = False Then
             sMsg = "Please check the values you have specified as one of them is not numeric." & vbNewLine & vbNewLine
             sMsg = sMsg & "This function will not continue." & vbNewLine
             MsgBox(sMsg, MsgBoxStyle.Exclamation, "Error Saving Preferences")
@@ -94,7 +94,7 @@ Public Class FrmPreferences
             Exit Sub
         Else
             ' CInt rounds, so 0.6 becomes 1 and passes while 0.5 becomes 0 and is rejected. A
-            ' value above 2147483647 passes IsNumeric but makes CInt throw an OverflowException.
+            ' value above 2147483647 was refused above as not numeric.
             If CInt(txtLetters.Text) < 1 Or CInt(txtNumbers.Text) < 1 Or CInt(txtPasswords.Text) < 1 Then
                 sMsg = "One of the values you have entered is smaller than 1, which is not allowed." & vbNewLine & vbNewLine
                 sMsg = sMsg & "This function will not continue." & vbNewLine
@@ -127,10 +127,10 @@ Public Class FrmPreferences
     End Sub
 
     ''' <summary>
-    ''' Activated fires each time the dialog regains focus, so any unsaved edits are replaced by the
-    ''' values stored in the INI file.
+    ''' Shown fires once, when the dialog first appears, so edits survive a message box or a switch
+    ''' to another window.
     ''' </summary>
-    Private Sub FrmPreferences_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmPreferences_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         wndOpenSettings()
         txtLetters.Focus()
     End Sub

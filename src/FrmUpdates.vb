@@ -107,11 +107,10 @@ Public Class FrmUpdates
                 Call File_Download("http://www.valretia.com/updates/passxupdate.upd", My.Application.Info.DirectoryPath & "\Updates\passxupdate.upd", False)
                 Call wndOpenUpdateFile(My.Application.Info.DirectoryPath & "\Updates\passxupdate.upd")
 
-                ' CInt throws on empty or non-numeric text before the <> "" checks are reached, so
-                ' such a value lands in the Catch and ends on the finish page. A newer build is
-                ' offered only when the version is not lower, e.g. running 1.2 build 40 against a
-                ' file with 1.2 build 41.
-                If CInt(strNEW_Build) > CInt(strBuild) AndAlso strNEW_Build <> "" AndAlso strBuild <> "" AndAlso CInt(strNEW_Version) >= CInt(strVersion) AndAlso strNEW_Version <> "" AndAlso strVersion <> "" Then
+                ' Version and build compare as one version number, so running 1.2 build 40, a file
+                ' with 1.2 build 41 or with 1.3 build 0 is offered. Empty or non-numeric text makes
+                ' Version throw, so such a value lands in the Catch and ends on the finish page.
+                If New Version(strNEW_Version & "." & strNEW_Build) > New Version(strVersion & "." & strBuild) AndAlso strNEW_Build <> "" AndAlso strBuild <> "" AndAlso strNEW_Version <> "" AndAlso strVersion <> "" Then
                     bNext.Text = "&Download »"
                     pStart.Visible = False
                     pAvailable.Visible = True

@@ -2,10 +2,10 @@ Option Compare Text
 
 Public Class FrmInsert
 
-    Private Sub FrmInsert_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmInsert_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         lstChars.Focus()
-        ' Activated runs each time this window regains focus, so switching away and back clears
-        ' the collected characters.
+        ' Shown runs once, so the characters collected survive a message box or a switch to
+        ' another window.
         txtChars.Text = ""
     End Sub
 
@@ -66,9 +66,8 @@ Public Class FrmInsert
 
         AddChar = lstChars.Items(lstChars.SelectedIndex)
 
-        ' Option Compare Text makes InStr case-insensitive, so a letter is refused as a duplicate
-        ' when its other case is already collected.
-        If InStr(txtChars.Text, AddChar) > 0 Then
+        ' A binary compare tells a letter from its other case, which Option Compare Text would not.
+        If InStr(txtChars.Text, AddChar, CompareMethod.Binary) > 0 Then
             Dim MsgStr As String
 
             MsgStr = "The character you have selected has already been added." & vbCrLf & vbCrLf

@@ -57,10 +57,14 @@ Module modControls
 		Dim intIndex As Integer
 		
 		FileOpen(1, strFilename, OpenMode.Output)
-		For intIndex = 0 To ListBoxName.Items.Count - 1
-			PrintLine(1, ListBoxName.Items.Item(intIndex))
-		Next intIndex
-		FileClose(1)
+		' The file is closed even when a write fails, so number 1 stays free.
+		Try
+			For intIndex = 0 To ListBoxName.Items.Count - 1
+				PrintLine(1, ListBoxName.Items.Item(intIndex))
+			Next intIndex
+		Finally
+			FileClose(1)
+		End Try
 	End Sub
 	
 	''' <summary>

@@ -40,7 +40,7 @@ Module modDirectory
 	Public Function Directory_Exists(ByRef strDirectory As String) As Boolean
 		' Any error leaves the result at its default of False.
 		On Error Resume Next
-		Directory_Exists = CBool(IIf(Dir(strDirectory, FileAttribute.Directory) <> "", True, False))
+		Directory_Exists = System.IO.Directory.Exists(strDirectory)
 	End Function
 	Public Sub Directory_Create(ByRef strDirectory As String)
 		If Directory_Exists(strDirectory) = False Then

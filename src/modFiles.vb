@@ -78,29 +78,32 @@ Module modFiles
             'Get the response stream
             Dim hWebResponse As System.Net.HttpWebResponse
             hWebResponse = CType(wRemote.GetResponse(), Net.HttpWebResponse)
-            'Read the stream into a byte array
-            Dim sChunks As IO.Stream = hWebResponse.GetResponseStream
+            'Read the stream into the byte array, and write it over to the local location
+            Using sChunks As IO.Stream = hWebResponse.GetResponseStream, _
+                  nFile As New IO.FileStream(strLocationToStoreFilename, IO.FileMode.Create, IO.FileAccess.Write)
 
-            lngLeftToRead = bytBuffer.Length
-            lngPosition = 0
-            ' Read may return fewer bytes than asked, so the loop keeps reading until the buffer
-            ' is full or the stream returns 0 at its end.
-            While lngLeftToRead > 0
-                lngBytesRead = sChunks.Read(bytBuffer, lngPosition, lngLeftToRead)
-                If lngBytesRead = 0 Then
-                    Exit While
-                End If
-                lngPosition += lngBytesRead
-                lngLeftToRead -= lngBytesRead
-            End While
+                lngLeftToRead = bytBuffer.Length
+                lngPosition = 0
+                ' Read may return fewer bytes than asked, so the loop keeps reading until the stream
+                ' returns 0 at its end. Each time the buffer is full it is written and used again.
+                While lngLeftToRead > 0
+                    lngBytesRead = sChunks.Read(bytBuffer, lngPosition, lngLeftToRead)
+                    If lngBytesRead = 0 Then
+                        Exit While
+                    End If
+                    lngPosition += lngBytesRead
+                    lngLeftToRead -= lngBytesRead
+                    If lngLeftToRead = 0 Then
+                        nFile.Write(bytBuffer, 0, lngPosition)
+                        lngPosition = 0
+                        lngLeftToRead = bytBuffer.Length
+                    End If
+                End While
 
-            'Write the small network file over to the local location
-            Dim nFile As New IO.FileStream(strLocationToStoreFilename, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
-            ' Only the lngPosition bytes actually received are written, not the whole buffer.
-            nFile.Write(bytBuffer, 0, lngPosition)
+                ' Only the lngPosition bytes actually received are written, not the whole buffer.
+                nFile.Write(bytBuffer, 0, lngPosition)
 
-            sChunks.Close()
-            nFile.Close()
+            End Using
 
             Return True
 
@@ -344,7 +347,9 @@ L0:
 
     Public Function File_GetAttribute(ByRef strFilename As String, ByVal Attrib As file_Attributes) As Boolean
         'Returns whether the attribute is set for the specified file
-        File_GetAttribute = CBool((GetAttributes(strFilename) And Attrib) = Attrib)
+        ' A missing file gives -1, every bit set, which is no attribute at all.
+        Dim intAttributes As Integer = GetAttributes(strFilename)
+        File_GetAttribute = intAttributes <> -1 AndAlso CBool((intAttributes And Attrib) = Attrib)
     End Function
 
     'Sets the attribute for the specified filename
@@ -372,7 +377,7 @@ L0:
 
     Public Function File_GetPath(ByRef strFilename As String) As String
         'Attempts to get the file path on the selected filename
-        File_GetPath = Mid(strFilename, 1, InStrRev(strFilename, "\") - 1)
+        File_GetPath = Mid(strFilename, 1, Math.Max(InStrRev(strFilename, "\") - 1, 0))
     End Function
 
     Public Function Filename_getLineCount(ByVal strFilename As String) As Integer
@@ -408,9 +413,8 @@ L0:
             'Open the specific filename
             FileOpen(1, strFilename, OpenMode.Input)
             Do While EOF(1) = False
-                ' Input reads comma-separated fields, not whole lines, so a line "a=1,b=2" is
-                ' matched as "a=1" and "b=2".
-                Input(1, strTmp)
+                ' LineInput reads whole lines, commas and quotes included.
+                strTmp = LineInput(1)
                 ' DoEvents lets other UI events run while file 1 is still open.
                 Application.DoEvents()
                 ' Option Compare Text already makes = ignore case, so LCase here does not change
@@ -434,9 +438,11 @@ L0:
         Dim strTmp As String = ""
         If File_Exists(strFilename) Then 'If the file exists then do the rest
             FileOpen(1, strFilename, OpenMode.Input)
-            ' The file is read from the start on every call, so line n costs n reads; zero or a
-            ' negative number returns "".
+            ' The file is read from the start on every call, so line n costs n reads; zero, a
+            ' negative number or a line past the end returns "".
             For lngLoop = 1 To intLine
+                strTmp = ""
+                If EOF(1) Then Exit For
                 strTmp = LineInput(1)
             Next
             'Close the file

@@ -59,8 +59,8 @@ Public Function math_RandomNumber(ByRef intMax As Integer, Optional ByRef intMin
     Dim intCount As Integer
 
     If bRememberNumbers Then
-        ' There are intNumsToRemember + 1 slots. A slot holding intMin counts as free because
-        ' drawn values are always above it.
+        ' There are intNumsToRemember + 1 slots. A slot at or below intMin, such as a fresh 0,
+        ' counts as free because drawn values are always above it.
         ReDim Preserve intRandomNumbers(intNumsToRemember)
     End If
 
@@ -82,7 +82,7 @@ Public Function math_RandomNumber(ByRef intMax As Integer, Optional ByRef intMin
             Next intCount
 
             For intCount = LBound(intRandomNumbers) To UBound(intRandomNumbers)
-                If intRandomNumbers(intCount) = intMin Then
+                If intRandomNumbers(intCount) <= intMin Then
                     intRandomNumbers(intCount) = intNum
 
                     Exit For
@@ -99,6 +99,13 @@ Public Function math_RandomNumber(ByRef intMax As Integer, Optional ByRef intMin
     Loop
 
     math_RandomNumber = intNum
+End Function
+
+''' <summary>
+''' True for numeric text that CInt turns into an Integer without overflowing.
+''' </summary>
+Public Function math_isInteger(ByVal strText As String) As Boolean
+    Return IsNumeric(strText) AndAlso Math.Abs(CDbl(strText)) < 2147483647.5
 End Function
 
 Public Sub math_ClearRandomList(Optional ByRef intNumsToRemember As Integer = 20)

@@ -121,6 +121,7 @@ Public Class DocumentTests
     <Theory>
     <InlineData("", "You have not entered anything into:  Maximum Letter Combinations.")>
     <InlineData("ab", "Please check the values")>
+    <InlineData("99999999999", "Please check the values")>
     <InlineData("0", "One of the values you have entered is smaller than 1")>
     Public Sub PreferencesRefuseBadValues(ByVal strLetters As String, ByVal strMessage As String)
         Dim iarShow As IAsyncResult = Begin(Sub() wndMain.mnuPreferences.PerformClick())

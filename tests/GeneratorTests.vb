@@ -136,6 +136,7 @@ Public Class GeneratorTests
     <Theory>
     <InlineData("", "5", "2", "You have not specified a string")>
     <InlineData("abcdef", "x", "2", "Please check the values")>
+    <InlineData("abcdef", "99999999999", "2", "Please check the values")>
     <InlineData("abcdef", "0", "2", "One of the values you have entered is smaller than 1")>
     <InlineData("abcdef", "3", "61", "The number of passwords you want to create is higher")>
     <InlineData("aabbcc", "4", "2", "When you use non duplicate characters")>
@@ -191,6 +192,44 @@ Public Class GeneratorTests
         AssertRefused(strMessage, 3, Sub()
                                          wndMain.txtUses.Text = strUses : wndMain.txtNumber3.Text = strCount
                                      End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData(0, 9)>
+    <InlineData(1, 10)>
+    <InlineData(2, 2)>
+    <InlineData(3, 1)>
+    Public Sub EachGeneratorEndsInAnErrorWhenNoOtherPasswordCanBeMade(ByVal intTab As Integer, ByVal intMade As Integer)
+        Dim actFill As Action = Sub()
+                                    With wndMain
+                                        .txtNonNumeric.Text = "0" : .txtNumeric.Text = "1" : .txtGroup.Text = "1" : .txtNumber.Text = "10"
+                                        .txtLength.Text = "1" : .chkCIncludeLetters.Checked = False : .chkCIncludeNumbers.Checked = True : .txtNumber4.Text = "11"
+                                        .txtString.Text = "ab" : .chkUseDuplicates.Checked = True : .txtNumofChars.Text = "1" : .txtNumber2.Text = "3"
+                                        .txtUses.Text = "1" : .txtNumber3.Text = "2"
+                                    End With
+                                End Sub
+        AddWords("alpha", "bravo", "charlie")
+
+        Assert.StartsWith("There was an error while generating the passwords.", Message(FillAndCreate(intTab, actFill)))
+        Assert.Equal(intMade, Passwords().Distinct().Count())
+    End Sub
+
+    <Fact>
+    Public Sub AOneLetterWordOrStringGivesItsLetterAgainAndAgain()
+        AddWords("a", "b", "c")
+        Create(3, Sub()
+                      wndMain.rbWordRandom.Checked = True : wndMain.txtUses.Text = "2" : wndMain.txtNumber3.Text = "1"
+                  End Sub)
+        Create(2, Sub()
+                      With wndMain
+                          .txtString.Text = "x" : .chkUseDuplicates.Checked = True : .chkNoExtraChars.Checked = True
+                          .txtNumofChars.Text = "3" : .txtNumber2.Text = "1"
+                      End With
+                  End Sub)
+
+        Dim lstPasswords As List(Of String) = Passwords()
+        Assert.Matches("^[abc]{6}$", lstPasswords(0))
+        Assert.Equal("xxx", lstPasswords(1))
     End Sub
 
     <Fact>

@@ -36,14 +36,16 @@ Public Class HelpTests
     End Function
 
     <Theory>
-    <InlineData("1", True)>
-    <InlineData("0", False)>
-    <InlineData(Nothing, False)>
-    Public Sub CheckForUpdatesOffersOnlyANewerBuild(ByVal strBuild As String, ByVal bOffered As Boolean)
+    <InlineData("1.0", "1", 0, True)>
+    <InlineData("1.1", "0", 0, True)>
+    <InlineData("1.0", "1", 200000, True)>
+    <InlineData("1.0", "0", 0, False)>
+    <InlineData("1.0", Nothing, 0, False)>
+    Public Sub CheckForUpdatesOffersOnlyANewerVersionOrBuild(ByVal strVersion As String, ByVal strBuild As String, ByVal intNotes As Integer, ByVal bOffered As Boolean)
         Dim strUpdate As String = Path.Combine(strServed, "updates", "passxupdate.upd")
         File.Delete(strUpdate)
         If strBuild IsNot Nothing Then
-            File.WriteAllText(strUpdate, "[Version]" & vbCrLf & "Value=1.0" & vbCrLf & "[Build]" & vbCrLf & "Value=" & strBuild & vbCrLf & "[Beta Version]" & vbCrLf & "Value=Beta 2" & vbCrLf)
+            File.WriteAllText(strUpdate, "; " & New String("-"c, intNotes) & vbCrLf & "[Version]" & vbCrLf & "Value=" & strVersion & vbCrLf & "[Build]" & vbCrLf & "Value=" & strBuild & vbCrLf & "[Beta Version]" & vbCrLf & "Value=Beta 2" & vbCrLf)
         End If
 
         Dim iarShow As IAsyncResult = Begin(Sub() wndMain.mnuCheckForUpdates.PerformClick())
@@ -52,7 +54,7 @@ Public Class HelpTests
 
         Assert.Equal(bOffered, Ui(Function() wndUpdates.pAvailable.Visible))
         Assert.Equal(Not bOffered, Ui(Function() wndUpdates.pFinish.Visible))
-        Assert.Equal(If(strBuild Is Nothing, "", "1.0 " & strBuild & " Beta 2"), Ui(Function() wndUpdates.lblNewVersion.Text & " " & wndUpdates.lblNewBuild.Text & " " & wndUpdates.lblNewDiscription.Text).Trim())
+        Assert.Equal(If(strBuild Is Nothing, "", strVersion & " " & strBuild & " Beta 2"), Ui(Function() wndUpdates.lblNewVersion.Text & " " & wndUpdates.lblNewBuild.Text & " " & wndUpdates.lblNewDiscription.Text).Trim())
         Ui(Sub() wndUpdates.bNext.PerformClick())
         Finish(iarShow)
         If bOffered Then Assert.Equal("http://www.valretia.com/downloads/passx.zip", AddressOpened())

@@ -52,14 +52,14 @@ Public Class StartTests
         Dim strMissing As String = strDocument & ".gone"
         File.WriteAllText(strDocument, "[BuildFromSettings]" & vbCrLf & "Length=12" & vbCrLf)
         File.Delete(strSettings)
-        File.WriteAllText(strSettings, "; PassX Settings:" & vbCrLf & vbCrLf & "[RecentFilenames]" & vbCrLf & "Filename1=" & strMissing & vbCrLf & "Filename2=" & strDocument & vbCrLf)
+        File.WriteAllText(strSettings, "; PassX Settings:" & vbCrLf & vbCrLf & "[RecentFilenames]" & vbCrLf & "Filename1=" & strMissing & vbCrLf & "Filename2=" & strDocument & vbNullChar & vbCrLf)
         Start(True)
 
         Dim mnuEntries As ToolStripItem() = Ui(Function() wndMain.mnuRecentFilenames.DropDownItems.Cast(Of ToolStripItem)().ToArray())
         Assert.Equal({strMissing, strDocument}, mnuEntries.Select(Function(m) m.Text))
         Assert.Equal({"RecentFilename1", "RecentFilename2"}, mnuEntries.Select(Function(m) m.Name))
 
-        Ui(Sub() mnuEntries(1).PerformClick())
+        Assert.Null(Message(Sub() mnuEntries(1).PerformClick()))
         Assert.Equal("PassX - [" & Path.GetFileName(strDocument) & "]", Ui(Function() wndMain.Text))
         Assert.Equal("12", Ui(Function() wndMain.txtLength.Text))
 
