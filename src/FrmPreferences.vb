@@ -6,9 +6,9 @@ Public Class FrmPreferences
 
     Private Sub wndOpenSettings()
         ' These defaults are used when a key is missing from the INI file.
-        txtLetters.Text = INI.Read("Settings", "MaximumLetterCombinations", "10")
-        txtNumbers.Text = INI.Read("Settings", "MaximumNumberCombinations", "10")
-        txtPasswords.Text = INI.Read("Settings", "MaximumPasswordsToCreate", "60")
+        txtLetters.Text = INI.Read("Settings", "MaximumLetterCombinations", MAXLETTERS)
+        txtNumbers.Text = INI.Read("Settings", "MaximumNumberCombinations", MAXNUMBERS)
+        txtPasswords.Text = INI.Read("Settings", "MaximumPasswordsToCreate", MAXPASSWORDS)
 
         ' Clear is only enabled while the recent-files list has entries.
         If RecentFilenames_isClear() = True Then

@@ -25,7 +25,7 @@ Public Class FrmInsert
         If txtChars.Text = "" Then
             MsgStr = "You have not specified any special characters to add." & vbCrLf & vbCrLf
             MsgStr = MsgStr + "This function will not continue." & vbCrLf
-            MsgBox(MsgStr, 48, "Error Adding Special Characters")
+            MsgBox(MsgStr, MsgBoxStyle.Exclamation, "Error Adding Special Characters")
             txtChars.Focus()
 
             Exit Sub
@@ -72,7 +72,7 @@ Public Class FrmInsert
 
             MsgStr = "The character you have selected has already been added." & vbCrLf & vbCrLf
             MsgStr = MsgStr + "This function will not continue." & vbCrLf
-            MsgBox(MsgStr, 48, "Error Adding Special Characters")
+            MsgBox(MsgStr, MsgBoxStyle.Exclamation, "Error Adding Special Characters")
 
             Exit Sub
         End If

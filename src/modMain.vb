@@ -90,8 +90,8 @@ Private Sub Main(ByVal strArguments As String())
 			.wndFocusControl()
 
 			' --- --- ---
-			.intMaxLetters = INI.Read("Settings", "MaximumLetterCombinations", "10")
-			.intMaxNumbers = INI.Read("Settings", "MaximumNumberCombinations", "10")
+			.intMaxLetters = INI.Read("Settings", "MaximumLetterCombinations", MAXLETTERS)
+			.intMaxNumbers = INI.Read("Settings", "MaximumNumberCombinations", MAXNUMBERS)
 			.intMaxPasswords = INI.Read("Settings", "MaximumPasswordsToCreate", MAXPASSWORDS)
 
 			' --- Start with a new document ---
