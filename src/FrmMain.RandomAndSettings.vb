@@ -20,12 +20,11 @@ Partial Public Class FrmMain
 
     'Recent Filenames
     Public Sub RecentFilenameEvent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim x, strMessage As String
+        Dim strMessage As String
 
-        x = "RecentFilename"
         Try
             Dim File As String = CType(sender, ToolStripMenuItem).Name
-            Dim ind As String = Microsoft.VisualBasic.Right(File, File.Length - x.Length)
+            Dim ind As String = Microsoft.VisualBasic.Right(File, File.Length - "RecentFilename".Length)
 
             Dim Filename As String = modString.String_Clean(INI.Read("RecentFilenames", "Filename" & ind, ""))
             If modFiles.File_Exists(Filename) = True Then
@@ -260,9 +259,7 @@ Partial Public Class FrmMain
 
         If txtInclude.Text <> "" Then
             intNumber = math_RandomNumber(UBound(strINCLUDE), 0, False, 20)
-            Dim strReturnData As String = strINCLUDE(intNumber)
-
-            Return strReturnData
+            Return strINCLUDE(intNumber)
         Else
             Return ""
         End If
@@ -445,7 +442,7 @@ loop1:
                     For n = 1 To i
 loop2:
                         b = math_RandomNumber(90, 65, False, 20)
-                        If Not isLetterOK(CType(Chr(b), String)) Then GoTo loop2
+                        If Not isLetterOK(Chr(b)) Then GoTo loop2
                         If b = l Then GoTo loop2
                         strChars = strChars & Chr(b)
                         l = b
@@ -454,7 +451,7 @@ loop2:
                     For n = 1 To i
 loop3:
                         b = math_RandomNumber(122, 97, False, 20)
-                        If Not isLetterOK(CType(Chr(b), String)) Then GoTo loop3
+                        If Not isLetterOK(Chr(b)) Then GoTo loop3
                         If b = l Then GoTo loop3
                         strChars = strChars & Chr(b)
                         l = b
@@ -463,10 +460,10 @@ loop3:
                     For n = 1 To i
 loop4:
                         b = math_RandomNumber(122, 65, False, 20)
-                        If Not isLetterOK(CType(Chr(b), String)) Then GoTo loop4
+                        If Not isLetterOK(Chr(b)) Then GoTo loop4
                         If b = l Then GoTo loop4
                         If b >= 91 And b <= 96 Then GoTo loop4
-                        strChars = strChars & CType(Chr(b), String)
+                        strChars = strChars & Chr(b)
                         l = b
                     Next
                 End If
@@ -475,10 +472,10 @@ loop4:
                     c = math_RandomNumber(y, 0, False, 20)
                     If n Mod 2 = 1 Then
                         b = math_RandomNumber(Len(strNumbers), 0, False, 20)
-                        strPassword = strPassword & CType(Mid(strNumbers, b, c), String)
+                        strPassword = strPassword & Mid(strNumbers, b, c)
                     Else
                         b = math_RandomNumber(Len(strChars), 0, False, 20)
-                        strPassword = strPassword & CType(Mid(strChars, b, c), String)
+                        strPassword = strPassword & Mid(strChars, b, c)
                     End If
 
                     strPassword = strPassword & wndPickCharacter()
@@ -574,7 +571,6 @@ loop4:
             chkCIncludeLetters.Focus()
             Exit Sub
         End If
-        y = CType(txtLength.Text, Integer)
         n = CType(txtNumber4.Text, Integer)
         sblStatus.Text = "Status:  Creating password(s), please wait..."
 
@@ -614,11 +610,11 @@ loop1:
                     j = i
 
                     If rbChrsUppercase.Checked = True Then
-                        strPassword = strPassword & CType(UCase(CType(Chr(i), String)), String)
+                        strPassword = strPassword & UCase(Chr(i))
                     ElseIf rbChrsLowercase.Checked = True Then
-                        strPassword = strPassword & CType(LCase(CType(Chr(i), String)), String)
+                        strPassword = strPassword & LCase(Chr(i))
                     ElseIf rbChrsMixture.Checked = True Then
-                        strPassword = strPassword & CType(CType(Chr(i), String), String)
+                        strPassword = strPassword & Chr(i)
                     End If
                 Next
 

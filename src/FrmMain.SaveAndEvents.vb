@@ -12,7 +12,6 @@ Partial Public Class FrmMain
         Dim intLength As Integer = 0
 
         Dim strMsg As String = ""
-        Dim strArray As String = ""
 
         Dim strTitle As String = ""
         Dim strBar As String = ""
@@ -61,40 +60,40 @@ Partial Public Class FrmMain
 
             'Generated Passwords
             'BuildFromRandom
-            ini.Write("BuildFromRandom", "Letters", CStr(txtNonNumeric.Text))
-            ini.Write("BuildFromRandom", "Numbers", CStr(txtNumeric.Text))
-            ini.Write("BuildFromRandom", "Passwords", CStr(txtNumber.Text))
-            ini.Write("BuildFromRandom", "Grouping", CStr(txtGroup.Text))
+            ini.Write("BuildFromRandom", "Letters", txtNonNumeric.Text)
+            ini.Write("BuildFromRandom", "Numbers", txtNumeric.Text)
+            ini.Write("BuildFromRandom", "Passwords", txtNumber.Text)
+            ini.Write("BuildFromRandom", "Grouping", txtGroup.Text)
             ' CInt on a Boolean gives -1 for True and 0 for False, so every checkbox and radio
             ' flag is stored as "-1" or "0".
-            ini.Write("BuildFromRandom", "LettersUppercase", CStr(CInt(rbUppercase.Checked)))
-            ini.Write("BuildFromRandom", "LettersLowercase", CStr(CInt(rbLowercase.Checked)))
-            ini.Write("BuildFromRandom", "LettersMixture", CStr(CInt(rbMixture.Checked)))
-            ini.Write("BuildFromRandom", "LettersNoToInclude", CStr(txtLettersToNotUse.Text))
-            ini.Write("BuildFromRandom", "NumbersNoToInclude", CStr(txtNumbersToNotUse.Text))
-            ini.Write("BuildFromRandom", "CharactersToInclude", CStr(txtInclude.Text))
-            ini.Write("BuildFromRandom", "HideCharacters", CStr(CInt(chkHideCharacters.Checked)))
+            ini.Write("BuildFromRandom", "LettersUppercase", CInt(rbUppercase.Checked))
+            ini.Write("BuildFromRandom", "LettersLowercase", CInt(rbLowercase.Checked))
+            ini.Write("BuildFromRandom", "LettersMixture", CInt(rbMixture.Checked))
+            ini.Write("BuildFromRandom", "LettersNoToInclude", txtLettersToNotUse.Text)
+            ini.Write("BuildFromRandom", "NumbersNoToInclude", txtNumbersToNotUse.Text)
+            ini.Write("BuildFromRandom", "CharactersToInclude", txtInclude.Text)
+            ini.Write("BuildFromRandom", "HideCharacters", CInt(chkHideCharacters.Checked))
 
             'BuildFromSettings
-            ini.Write("BuildFromSettings", "Length", CStr(txtLength.Text))
-            ini.Write("BuildFromSettings", "IncludeLetters", CStr(CInt(chkCIncludeLetters.Checked)))
-            ini.Write("BuildFromSettings", "IncludeNumbers", CStr(CInt(chkCIncludeNumbers.Checked)))
-            ini.Write("BuildFromSettings", "CharsUppercase", CStr(CInt(rbChrsUppercase.Checked)))
-            ini.Write("BuildFromSettings", "CharsLowercase", CStr(CInt(rbChrsLowercase.Checked)))
-            ini.Write("BuildFromSettings", "CharsMixture", CStr(CInt(rbChrsMixture.Checked)))
-            ini.Write("BuildFromSettings", "Passwords", CStr(txtNumber4.Text))
+            ini.Write("BuildFromSettings", "Length", txtLength.Text)
+            ini.Write("BuildFromSettings", "IncludeLetters", CInt(chkCIncludeLetters.Checked))
+            ini.Write("BuildFromSettings", "IncludeNumbers", CInt(chkCIncludeNumbers.Checked))
+            ini.Write("BuildFromSettings", "CharsUppercase", CInt(rbChrsUppercase.Checked))
+            ini.Write("BuildFromSettings", "CharsLowercase", CInt(rbChrsLowercase.Checked))
+            ini.Write("BuildFromSettings", "CharsMixture", CInt(rbChrsMixture.Checked))
+            ini.Write("BuildFromSettings", "Passwords", txtNumber4.Text)
 
             'BuildFromString
-            ini.Write("BuildFromString", "String", CStr(txtString.Text))
-            ini.Write("BuildFromString", "HideString", CStr(CInt(chkHideString.Checked)))
-            ini.Write("BuildFromString", "StringOpposite", CStr(CInt(rbStringOpposite.Checked)))
-            ini.Write("BuildFromString", "StringUppercase", CStr(CInt(rbStringUppercase.Checked)))
-            ini.Write("BuildFromString", "StringLowercase", CStr(CInt(rbStringLowercase.Checked)))
-            ini.Write("BuildFromString", "StringLeave", CStr(CInt(rbStringLeave.Checked)))
-            ini.Write("BuildFromString", "UseDuplicates", CStr(CInt(chkUseDuplicates.Checked)))
-            ini.Write("BuildFromString", "NoExtraChars", CStr(CInt(chkNoExtraChars.Checked)))
-            ini.Write("BuildFromString", "NumberofChars", CStr(txtNumofChars.Text))
-            ini.Write("BuildFromString", "Passwords", CStr(txtNumber2.Text))
+            ini.Write("BuildFromString", "String", txtString.Text)
+            ini.Write("BuildFromString", "HideString", CInt(chkHideString.Checked))
+            ini.Write("BuildFromString", "StringOpposite", CInt(rbStringOpposite.Checked))
+            ini.Write("BuildFromString", "StringUppercase", CInt(rbStringUppercase.Checked))
+            ini.Write("BuildFromString", "StringLowercase", CInt(rbStringLowercase.Checked))
+            ini.Write("BuildFromString", "StringLeave", CInt(rbStringLeave.Checked))
+            ini.Write("BuildFromString", "UseDuplicates", CInt(chkUseDuplicates.Checked))
+            ini.Write("BuildFromString", "NoExtraChars", CInt(chkNoExtraChars.Checked))
+            ini.Write("BuildFromString", "NumberofChars", txtNumofChars.Text)
+            ini.Write("BuildFromString", "Passwords", txtNumber2.Text)
 
             'BuildFromWords
             For iNum = 0 To clstWords.Items.Count - 1
@@ -104,28 +103,26 @@ Partial Public Class FrmMain
                 ini.Write("BuildFromWords", "Word" & CStr(iNum + 1), CStr(clstWords.Items(iNum)))
             Next
 
-            ini.Write("BuildFromWords", "WordFirst", CStr(CInt(rbWordFirst.Checked)))
-            ini.Write("BuildFromWords", "WordEnd", CStr(CInt(rbWordEnd.Checked)))
-            ini.Write("BuildFromWords", "WordRandom", CStr(CInt(rbWordRandom.Checked)))
-            ini.Write("BuildFromWords", "PickRandomWords", CStr(CInt(chkPickRandomWords.Checked)))
-            ini.Write("BuildFromWords", "UseofEachWord", CStr(txtUses.Text))
-            ini.Write("BuildFromWords", "Passwords", CStr(txtNumber3.Text))
+            ini.Write("BuildFromWords", "WordFirst", CInt(rbWordFirst.Checked))
+            ini.Write("BuildFromWords", "WordEnd", CInt(rbWordEnd.Checked))
+            ini.Write("BuildFromWords", "WordRandom", CInt(rbWordRandom.Checked))
+            ini.Write("BuildFromWords", "PickRandomWords", CInt(chkPickRandomWords.Checked))
+            ini.Write("BuildFromWords", "UseofEachWord", txtUses.Text)
+            ini.Write("BuildFromWords", "Passwords", txtNumber3.Text)
 
             'Settings
-            ini.Write("Settings", "ClearPasswords", CStr(CInt(chkClearPasswords.Checked)))
-            ini.Write("Settings", "CheckPasswords", CStr(CInt(chkCheckPasswords.Checked)))
-            ini.Write("Settings", "ShowPasswords", CStr(CInt(chkShowPasswords.Checked)))
+            ini.Write("Settings", "ClearPasswords", CInt(chkClearPasswords.Checked))
+            ini.Write("Settings", "CheckPasswords", CInt(chkCheckPasswords.Checked))
+            ini.Write("Settings", "ShowPasswords", CInt(chkShowPasswords.Checked))
             ' Stores the open tab's index (0 to 3), in the same order that bCreate_Click uses.
-            ini.Write("Settings", "SelectedSection", CStr(tcOptions.SelectedIndex))
+            ini.Write("Settings", "SelectedSection", tcOptions.SelectedIndex)
 
             ' The filename and the changed flag are set only after every write has succeeded. If
             ' an exception occurs they are left as they were and the title does not change.
             strOpenFilename = strFilename
             bHasChanged = False
 
-            Dim strShortFilename As String = File_ShortPath(strFilename)
-
-            Me.Text = "PassX - [" & strShortFilename & "]"
+            Me.Text = "PassX - [" & File_ShortPath(strFilename) & "]"
 
         Catch ex As Exception
 
@@ -316,7 +313,7 @@ Partial Public Class FrmMain
         ' the status bar while this box has focus.
         strPreviousMessage = sblStatus.Text
 
-        sblStatus.Text = "Number of individual  characters:  " & CStr(string_NumofIndividualChars(txtString.Text))
+        sblStatus.Text = "Number of individual  characters:  " & string_NumofIndividualChars(txtString.Text)
 
     End Sub
 
@@ -816,7 +813,7 @@ Partial Public Class FrmMain
 
         wndDocumentChanged()
 
-        sblStatus.Text = "Number of individual characters:  " & CStr(string_NumofIndividualChars(txtString.Text))
+        sblStatus.Text = "Number of individual characters:  " & string_NumofIndividualChars(txtString.Text)
 
     End Sub
 

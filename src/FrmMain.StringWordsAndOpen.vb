@@ -714,15 +714,11 @@ CreateNewPassword:
     ''' </summary>
     Public Sub wndDocumentChanged()
 
-        Dim strPath As String
-
         bHasChanged = True
 
         If strOpenFilename <> "" Then
 
-            strPath = "PassX - [*" & File_ShortPath(strOpenFilename) & "]"
-
-            Me.Text = strPath
+            Me.Text = "PassX - [*" & File_ShortPath(strOpenFilename) & "]"
 
         Else
 
@@ -899,9 +895,7 @@ CreateNewPassword:
             strOpenFilename = strFilename
             bHasChanged = False
 
-            Dim strName As String = File_ShortPath(strOpenFilename)
-
-            Me.Text = "PassX - [" & strName & "]"
+            Me.Text = "PassX - [" & File_ShortPath(strOpenFilename) & "]"
 
         Catch ex As Exception
 

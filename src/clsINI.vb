@@ -41,12 +41,12 @@ Public Class clsINI
         If IO.File.Exists(strINI_Filename) = False Then
             Read = strDefault
         Else
-            intCopied = GetPrivateProfileString(strSection, strSetting, strDefault, strValue, CInt(Len(strValue)), strINI_Filename)
+            intCopied = GetPrivateProfileString(strSection, strSetting, strDefault, strValue, Len(strValue), strINI_Filename)
 
             ' Zero copied characters, for example an empty stored value, also yield the default.
             If intCopied Then
                 ' Only the copied part is kept, which drops the buffer's padding spaces.
-                Read = CStr(Trim$(Left$(strValue, intCopied)))
+                Read = Trim$(Left$(strValue, intCopied))
             Else
                 Read = strDefault
             End If

@@ -83,8 +83,6 @@ Public Function String_Clean(ByVal strString As String) As String
         Dim strZ1 As String
         Dim strZ2 As String
 
-        intHalfLen = Convert.ToInt32(System.Math.Round(intHalfLen, 0))
-
         ' --- Check if number is even ---
         If math_isNumberEven(Len(strText)) = False Then
             ' --- Uneven ---
