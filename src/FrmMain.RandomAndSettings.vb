@@ -23,18 +23,18 @@ Partial Public Class FrmMain
         Dim strMessage As String
 
         Try
-            Dim File As String = CType(sender, ToolStripMenuItem).Name
-            Dim ind As String = Microsoft.VisualBasic.Right(File, File.Length - "RecentFilename".Length)
+            Dim strName As String = CType(sender, ToolStripMenuItem).Name
+            Dim strIndex As String = Microsoft.VisualBasic.Right(strName, strName.Length - "RecentFilename".Length)
 
-            Dim Filename As String = modString.String_Clean(INI.Read("RecentFilenames", "Filename" & ind, ""))
-            If modFiles.File_Exists(Filename) = True Then
-                wndOpenRecentFilename(CType(ind, Integer))
+            Dim strFilename As String = modString.String_Clean(INI.Read("RecentFilenames", "Filename" & strIndex, ""))
+            If modFiles.File_Exists(strFilename) = True Then
+                wndOpenRecentFilename(CType(strIndex, Integer))
             Else
                 strMessage = "It has been detected the recent filename you are trying to open does not exist." & ControlChars.NewLine & ControlChars.NewLine
                 strMessage = strMessage & "Please check the recent file before attempting to open it." & ControlChars.NewLine
 
                 MsgBox(strMessage, MsgBoxStyle.Exclamation, "Recent Filename Not Found")
-                RecentFilenames_Remove(CType(ind, Integer))
+                RecentFilenames_Remove(CType(strIndex, Integer))
             End If
         Catch ex As Exception
             strMessage = "An error occured while while trying to open." & ControlChars.NewLine & ControlChars.NewLine
@@ -305,9 +305,9 @@ Partial Public Class FrmMain
 
 #Region "String Builder"
     Public Sub wndBuildFromRandom()
-        Dim x, y, z, p As Integer
-        Dim i, j, k, l, m As Integer
-        Dim b, c, n As Integer
+        Dim intLetters, intGroupSize, intNumberofPasswords, intNumbers As Integer
+        Dim intLettersToDraw, intNumbersToDraw, intClearBefore, intPrevious, intNumberofGroups As Integer
+        Dim intRandomNumber, intGroupLength, n As Integer
         Dim intTries As Integer
         Dim strPassword, strChars, strNumbers As String
         Dim strError As String
@@ -397,85 +397,85 @@ Partial Public Class FrmMain
         Try
             sblStatus.Text = "Status:  Creating password(s), please wait..."
 
-            p = CType(txtNumeric.Text, Integer)
-            x = CType(txtNonNumeric.Text, Integer)
-            z = CType(txtNumber.Text, Integer)
-            y = CType(txtGroup.Text, Integer)
+            intNumbers = CType(txtNumeric.Text, Integer)
+            intLetters = CType(txtNonNumeric.Text, Integer)
+            intNumberofPasswords = CType(txtNumber.Text, Integer)
+            intGroupSize = CType(txtGroup.Text, Integer)
 
             wndAddLetters()
             wndAddNumbers()
             wndAddCharacters()
 
-            pbProgress.Maximum = z
+            pbProgress.Maximum = intNumberofPasswords
             pbProgress.Minimum = 0
             pbProgress.Enabled = True
 
             If chkClearPasswords.Checked = True Then
                 wndPasswords.clstPasswords.Items.Clear()
-                k = 0
+                intClearBefore = 0
             Else
-                k = wndPasswords.clstPasswords.Items.Count
+                intClearBefore = wndPasswords.clstPasswords.Items.Count
             End If
 
-            i = x * 6
-            j = p * 6
+            intLettersToDraw = intLetters * 6
+            intNumbersToDraw = intNumbers * 6
 
-            m = p + x
-            l = 0
+            intNumberofGroups = intNumbers + intLetters
+            intPrevious = 0
 
-            For a As Integer = 1 To z
+            For a As Integer = 1 To intNumberofPasswords
 restart:
                 strChars = ""
                 strNumbers = ""
                 strPassword = ""
 
-                For n = 1 To j
+                For n = 1 To intNumbersToDraw
 loop1:
-                    b = math_RandomNumber(9, 0, False, 20)
-                    If Not isNumberOK(CType(b, String)) Then GoTo loop1
-                    If b = l Then GoTo loop1
-                    strNumbers = strNumbers & CType(b, String)
-                    l = b
+                    intRandomNumber = math_RandomNumber(9, 0, False, 20)
+                    If Not isNumberOK(CType(intRandomNumber, String)) Then GoTo loop1
+                    If intRandomNumber = intPrevious Then GoTo loop1
+                    strNumbers = strNumbers & CType(intRandomNumber, String)
+                    intPrevious = intRandomNumber
                 Next
 
                 If rbUppercase.Checked = True Then
-                    For n = 1 To i
+                    For n = 1 To intLettersToDraw
 loop2:
-                        b = math_RandomNumber(90, 65, False, 20)
-                        If Not isLetterOK(Chr(b)) Then GoTo loop2
-                        If b = l Then GoTo loop2
-                        strChars = strChars & Chr(b)
-                        l = b
+                        intRandomNumber = math_RandomNumber(90, 65, False, 20)
+                        If Not isLetterOK(Chr(intRandomNumber)) Then GoTo loop2
+                        If intRandomNumber = intPrevious Then GoTo loop2
+                        strChars = strChars & Chr(intRandomNumber)
+                        intPrevious = intRandomNumber
                     Next
                 ElseIf rbLowercase.Checked = True Then
-                    For n = 1 To i
+                    For n = 1 To intLettersToDraw
 loop3:
-                        b = math_RandomNumber(122, 97, False, 20)
-                        If Not isLetterOK(Chr(b)) Then GoTo loop3
-                        If b = l Then GoTo loop3
-                        strChars = strChars & Chr(b)
-                        l = b
+                        intRandomNumber = math_RandomNumber(122, 97, False, 20)
+                        If Not isLetterOK(Chr(intRandomNumber)) Then GoTo loop3
+                        If intRandomNumber = intPrevious Then GoTo loop3
+                        strChars = strChars & Chr(intRandomNumber)
+                        intPrevious = intRandomNumber
                     Next
                 ElseIf rbMixture.Checked = True Then
-                    For n = 1 To i
+                    For n = 1 To intLettersToDraw
 loop4:
-                        b = math_RandomNumber(122, 65, False, 20)
-                        If Not isLetterOK(Chr(b)) Then GoTo loop4
-                        If b = l Then GoTo loop4
-                        If b >= 91 And b <= 96 Then GoTo loop4
-                        strChars = strChars & Chr(b)
-                        l = b
+                        intRandomNumber = math_RandomNumber(122, 65, False, 20)
+                        If Not isLetterOK(Chr(intRandomNumber)) Then GoTo loop4
+                        If intRandomNumber = intPrevious Then GoTo loop4
+                        If intRandomNumber >= 91 And intRandomNumber <= 96 Then GoTo loop4
+                        strChars = strChars & Chr(intRandomNumber)
+                        intPrevious = intRandomNumber
                     Next
                 End If
 
-                For n = 1 To m
-                    c = math_RandomNumber(y, 0, False, 20)
+                For n = 1 To intNumberofGroups
+                    intGroupLength = math_RandomNumber(intGroupSize, 0, False, 20)
                     If n Mod 2 = 1 Then
-                        b = math_RandomNumber(Len(strNumbers), 0, False, 20)
-                        strPassword = strPassword & Mid(strNumbers, b, c)
+                        intRandomNumber = math_RandomNumber(Len(strNumbers), 0, False, 20)
+                        strPassword = strPassword & Mid(strNumbers, intRandomNumber, intGroupLength)
                     Else
-                        b = math_RandomNumber(Len(strChars), 0, False, 20)
-                        strPassword = strPassword & Mid(strChars, b, c)
+                        intRandomNumber = math_RandomNumber(Len(strChars), 0, False, 20)
+                        strPassword = strPassword & Mid(strChars, intRandomNumber, intGroupLength)
                     End If
 
                     strPassword = strPassword & wndPickCharacter()
@@ -499,7 +499,7 @@ loop4:
                 pbProgress.Value = a
                 sblStatus.Text = "Status:  " & CType(a, String) & " password(s) created."
             Next
-            wndPasswords.clstPasswords.SelectedIndex = k
+            wndPasswords.clstPasswords.SelectedIndex = intClearBefore
 
             If chkShowPasswords.Checked = True Then
                 wndPasswords.ShowDialog()
@@ -514,11 +514,11 @@ loop4:
     End Sub
 
     Public Sub wndBuildFromSettings()
-        Dim x, y, n As Integer
-        Dim i, j, l As Integer
+        Dim x, intCount, intNumberofPasswords As Integer
+        Dim intRandomNumber, intPrevious, intClearBefore As Integer
         Dim intTries As Integer
         Dim strPassword, strError As String
-        Dim Asc1, Asc2 As Integer
+        Dim intLowestCode, intHighestCode As Integer
 
         If txtLength.Text = "" Then
             strError = "You have not specified how long you want each passwrd to be." & ControlChars.NewLine & _
@@ -571,50 +571,50 @@ loop4:
             chkCIncludeLetters.Focus()
             Exit Sub
         End If
-        n = CType(txtNumber4.Text, Integer)
+        intNumberofPasswords = CType(txtNumber4.Text, Integer)
         sblStatus.Text = "Status:  Creating password(s), please wait..."
 
-        pbProgress.Maximum = n
+        pbProgress.Maximum = intNumberofPasswords
         pbProgress.Minimum = 0
         pbProgress.Enabled = True
 
         If chkClearPasswords.Checked = True Then
             wndPasswords.clstPasswords.Items.Clear()
-            l = 0
+            intClearBefore = 0
         Else
-            l = wndPasswords.clstPasswords.Items.Count
+            intClearBefore = wndPasswords.clstPasswords.Items.Count
         End If
 
-        j = 0
+        intPrevious = 0
 
         If chkCIncludeLetters.Checked = True Then
-            Asc1 = 65
-            Asc2 = 122
+            intLowestCode = 65
+            intHighestCode = 122
         End If
         If chkCIncludeNumbers.Checked = True Then
-            Asc1 = 48
+            intLowestCode = 48
             If chkCIncludeLetters.Checked = False Then
-                Asc2 = 57
+                intHighestCode = 57
             End If
         End If
 
         Try
-            For y = 1 To n
+            For intCount = 1 To intNumberofPasswords
 restart:
                 strPassword = ""
                 For x = 1 To CType(txtLength.Text, Integer)
 loop1:
-                    i = math_RandomNumber(Asc2, Asc1 - 1, True, 5)
-                    If i = j Then GoTo loop1
-                    If i >= 58 And i <= 64 Or i >= 91 And i <= 96 Then GoTo loop1
-                    j = i
+                    intRandomNumber = math_RandomNumber(intHighestCode, intLowestCode - 1, True, 5)
+                    If intRandomNumber = intPrevious Then GoTo loop1
+                    If intRandomNumber >= 58 And intRandomNumber <= 64 Or intRandomNumber >= 91 And intRandomNumber <= 96 Then GoTo loop1
+                    intPrevious = intRandomNumber
 
                     If rbChrsUppercase.Checked = True Then
-                        strPassword = strPassword & UCase(Chr(i))
+                        strPassword = strPassword & UCase(Chr(intRandomNumber))
                     ElseIf rbChrsLowercase.Checked = True Then
-                        strPassword = strPassword & LCase(Chr(i))
+                        strPassword = strPassword & LCase(Chr(intRandomNumber))
                     ElseIf rbChrsMixture.Checked = True Then
-                        strPassword = strPassword & Chr(i)
+                        strPassword = strPassword & Chr(intRandomNumber)
                     End If
                 Next
 
@@ -633,10 +633,10 @@ loop1:
                 End If
                 intTries = 0
 
-                pbProgress.Value = y
-                sblStatus.Text = "Status:  " & CType(y, String) & " password(s) created."
+                pbProgress.Value = intCount
+                sblStatus.Text = "Status:  " & CType(intCount, String) & " password(s) created."
             Next
-            wndPasswords.clstPasswords.SelectedIndex = l
+            wndPasswords.clstPasswords.SelectedIndex = intClearBefore
 
             If chkShowPasswords.Checked = True Then
                 wndPasswords.ShowDialog()

@@ -16,7 +16,7 @@ Partial Public Class FrmMain
 
         Dim bCanContinue As Boolean = True
 
-        Dim intCharacter As Integer
+        Dim intRejected As Integer
         Dim intClearBefore As Integer
         Dim intPreviousLetter As Integer
         Dim intX As Integer
@@ -218,9 +218,9 @@ Partial Public Class FrmMain
 CreateNewPassword:
 
                 strPassword = ""
-                ' intCharacter counts rejected draws for the whole password, not for each
+                ' intRejected counts rejected draws for the whole password, not for each
                 ' character.
-                intCharacter = 0
+                intRejected = 0
 
                 For intX = 1 To intNumberofChars
 
@@ -298,14 +298,14 @@ CreateNewPassword:
 
                             Else
 
-                                intCharacter += 1
+                                intRejected += 1
 
                             End If
 
                             ' This exit fires only when the rejected count equals the string
                             ' length exactly. That one time, a repeated character is accepted;
                             ' after that, draws keep looping until a new character turns up.
-                            If intCharacter = Len(strString) Then
+                            If intRejected = Len(strString) Then
 
                                 bCanContinue = False
 
@@ -413,7 +413,7 @@ CreateNewPassword:
         Dim intClearBefore As Integer
         Dim intUse As Integer
         Dim intNumberofPasswords As Integer
-        Dim intPreviousWord As Integer
+        Dim intPreviousLetter As Integer
         Dim intRandomNumber As Integer
         Dim intCount As Integer
         Dim intTries As Integer
@@ -421,9 +421,9 @@ CreateNewPassword:
         Dim strError As String
         Dim strCharacter As String
         Dim strPassword As String
-        Dim strList As String
+        Dim strWord As String
 
-        Dim clsList As New ArrayList
+        Dim alWords As New ArrayList
 
 #End Region
 
@@ -544,8 +544,8 @@ CreateNewPassword:
 
             ' Only checked words are used. The copy keeps them in display order, so index 0 is the
             ' first checked word.
-            clsList.AddRange(clstWords.CheckedItems)
-            clsList.TrimToSize()
+            alWords.AddRange(clstWords.CheckedItems)
+            alWords.TrimToSize()
 
             If chkClearPasswords.Checked = True Then
 
@@ -558,10 +558,10 @@ CreateNewPassword:
 
             End If
 
-            ' intPreviousWord holds the last letter position drawn in random-letter mode. It is
+            ' intPreviousLetter holds the last letter position drawn in random-letter mode. It is
             ' kept across words and passwords, so two draws in a row never take the same position
             ' but in a one-letter word.
-            intPreviousWord = 0
+            intPreviousLetter = 0
 
 #End Region
 
@@ -577,12 +577,12 @@ CreateNewPassword:
 
                 ' One segment is added per checked word. With random picking, a word may be used
                 ' more than once or not at all in a password.
-                For intCount = 0 To clsList.Count - 1
+                For intCount = 0 To alWords.Count - 1
 
                     If chkPickRandomWords.Checked = True Then
 
-                        ' Here the result is used as a zero-based index into clsList.
-                        intRandomNumber = math_RandomNumber(clsList.Count, 0, False, 20) - 1
+                        ' Here the result is used as a zero-based index into alWords.
+                        intRandomNumber = math_RandomNumber(alWords.Count, 0, False, 20) - 1
 
                     Else
 
@@ -595,15 +595,15 @@ CreateNewPassword:
                     strCharacter = ""
                     ' The word is read before intRandomNumber is reused for letter positions
                     ' below.
-                    strList = clsList(intRandomNumber).ToString
+                    strWord = alWords(intRandomNumber).ToString
 
                     If rbWordFirst.Checked = True Then
 
-                        strCharacter = Strings.Left(strList, 1)
+                        strCharacter = Strings.Left(strWord, 1)
 
                     ElseIf rbWordEnd.Checked = True Then
 
-                        strCharacter = Strings.Right(strList, 1)
+                        strCharacter = Strings.Right(strWord, 1)
 
                     ElseIf rbWordRandom.Checked = True Then
 
@@ -617,13 +617,13 @@ CreateNewPassword:
                                 ' Positions can repeat within a word as long as they are not
                                 ' adjacent draws, so 3 uses of a 2-letter word gives letters like
                                 ' 1, 2, 1. A one-letter word has only its one position.
-                                intRandomNumber = math_RandomNumber(Len(strList), 0, False, 20)
+                                intRandomNumber = math_RandomNumber(Len(strWord), 0, False, 20)
 
-                            Loop Until intRandomNumber <> intPreviousWord OrElse Len(strList) < 2
+                            Loop Until intRandomNumber <> intPreviousLetter OrElse Len(strWord) < 2
 
-                            intPreviousWord = intRandomNumber
+                            intPreviousLetter = intRandomNumber
 
-                            strCharacter = strCharacter & Mid$(strList, intRandomNumber, 1)
+                            strCharacter = strCharacter & Mid$(strWord, intRandomNumber, 1)
 
                         Next intX
 

@@ -19,11 +19,11 @@ Public Class FrmPasswords
     Private Function wndListString() As String
         Dim I As Integer
         Dim alPasswords As New ArrayList
-        Dim strTotalStrings As String
+        Dim strNumberFormat As String
         Dim strScrap As String
         alPasswords.AddRange(clstPasswords.CheckedItems)
         alPasswords.TrimToSize()
-        strTotalStrings = string_FormatNumber(alPasswords.Count)
+        strNumberFormat = string_FormatNumber(alPasswords.Count)
         strScrap = "Passwords saved:  " & alPasswords.Count & vbNewLine
         strScrap &= "Passwords created at:  " & Now() & vbNewLine
         strScrap &= "Passwords created by:  " & windows_getCurrentUsername() & vbNewLine
@@ -32,7 +32,7 @@ Public Class FrmPasswords
         ' Passwords are numbered from 1, in list order, using the pattern from
         ' string_FormatNumber.
         For I = 0 To (alPasswords.Count - 1)
-            strScrap &= "Password " & Format((I + 1), strTotalStrings) & ":  " & alPasswords(I).ToString & vbNewLine
+            strScrap &= "Password " & Format((I + 1), strNumberFormat) & ":  " & alPasswords(I).ToString & vbNewLine
         Next
         Return strScrap
     End Function
@@ -44,7 +44,7 @@ Public Class FrmPasswords
     Private Sub bSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bSave.Click
         Dim I As Integer, intReturn As Integer
         Dim strFilename As String = ""
-        Dim strStrings As String
+        Dim strNumberFormat As String
         Dim alPasswords As New ArrayList
         Try
             alPasswords.AddRange(clstPasswords.CheckedItems)
@@ -70,7 +70,7 @@ Public Class FrmPasswords
             ' Cancel leaves before any file is opened, so an existing file is untouched.
             If intReturn = Windows.Forms.DialogResult.Cancel Then Exit Sub
             If sfDialog.FileName <> "" Then strFilename = sfDialog.FileName
-            strStrings = string_FormatNumber(alPasswords.Count)
+            strNumberFormat = string_FormatNumber(alPasswords.Count)
             ' Output mode replaces an existing file. The dialog has already asked before
             ' overwriting.
             FileOpen(1, strFilename, OpenMode.Output)
@@ -82,7 +82,7 @@ Public Class FrmPasswords
             PrintLine(1, "")
             PrintLine(1, "")
             For I = 0 To (alPasswords.Count - 1)
-                PrintLine(1, "Password " & Format((I + 1), strStrings) & ":  " & alPasswords(I).ToString)
+                PrintLine(1, "Password " & Format((I + 1), strNumberFormat) & ":  " & alPasswords(I).ToString)
             Next
             FileClose(1)
         Catch ex As Exception
@@ -155,7 +155,7 @@ Public Class FrmPasswords
     End Sub
 
     Private Sub pdPrintDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdPrintDoc.PrintPage
-        Dim intLineFit As Integer, intCharFit As Integer, srtContinuingDoc As String
+        Dim intLineFit As Integer, intCharFit As Integer, strContinuingDoc As String
         Dim strf As New StringFormat
         Dim rectStart As New RectangleF(e.MarginBounds.Left, e.MarginBounds.Top, e.MarginBounds.Width, e.MarginBounds.Height)
         ' The height is one font line short of the margin box so the last line drawn is never cut
@@ -170,8 +170,8 @@ Public Class FrmPasswords
         ' MeasureString reports in intCharFit how many characters fit on this page, with
         ' whole-word trimming, and only that many are drawn.
         e.Graphics.MeasureString(strStringPrint, oPrintFont, sizeFullView, strf, intCharFit, intLineFit)
-        srtContinuingDoc = strStringPrint.Substring(0, intCharFit)
-        e.Graphics.DrawString(srtContinuingDoc, oPrintFont, Brushes.Black, rectStart, strf)
+        strContinuingDoc = strStringPrint.Substring(0, intCharFit)
+        e.Graphics.DrawString(strContinuingDoc, oPrintFont, Brushes.Black, rectStart, strf)
         ' Any text that did not fit is kept for the next page. Each PrintPage call consumes
         ' strStringPrint from the front.
         If intCharFit < strStringPrint.Length Then

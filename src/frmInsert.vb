@@ -20,7 +20,7 @@ Public Class FrmInsert
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        Dim MsgStr As String, MyBox As TextBox
+        Dim MsgStr As String, TextBoxActive As TextBox
 
         If txtChars.Text = "" Then
             MsgStr = "You have not specified any special characters to add." & vbCrLf & vbCrLf
@@ -35,9 +35,9 @@ Public Class FrmInsert
         If TypeOf wndMain.ActiveControl Is TextBox Then
             ' SelectedText replaces the selection in that box, or inserts at the caret when
             ' nothing is selected.
-            MyBox = wndMain.ActiveControl
+            TextBoxActive = wndMain.ActiveControl
             'Add the characters specified
-            MyBox.SelectedText = txtChars.Text
+            TextBoxActive.SelectedText = txtChars.Text
         End If
 
         ' Closes even when no text box was active and nothing was inserted.

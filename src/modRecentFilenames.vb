@@ -94,13 +94,13 @@ Module modRecentFilenames
     ''' </summary>
     Public Sub RecentFilenames_Remove(ByVal intPosition As Integer)
         Dim c As Integer
-        Dim z As String = ""
+        Dim strFilename As String = ""
 
         INI.Write("RecentFilenames", "Filename" & intPosition, "")
 
         For c = intPosition + 1 To intMAXFILES
-            z = INI.Read("RecentFilenames", "Filename" & c, "")
-            INI.Write("RecentFilenames", "Filename" & c - 1, z)
+            strFilename = INI.Read("RecentFilenames", "Filename" & c, "")
+            INI.Write("RecentFilenames", "Filename" & c - 1, strFilename)
             INI.Write("RecentFilenames", "Filename" & c, "")
         Next c
 

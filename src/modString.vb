@@ -79,38 +79,38 @@ Public Function String_Clean(ByVal strString As String) As String
         '## Returns: Text
 
         Dim intHalfLen As Integer = Len(strText) \ 2
-        Dim strZ As String
-        Dim strZ1 As String
-        Dim strZ2 As String
+        Dim strFirstHalf As String
+        Dim strMiddle As String
+        Dim strSecondHalf As String
 
         ' --- Check if number is even ---
         If math_isNumberEven(Len(strText)) = False Then
             ' --- Uneven ---
             ' --- Remove left digits ---
-            strZ = Left(strText, intHalfLen)
+            strFirstHalf = Left(strText, intHalfLen)
 
             ' --- Remove left digits ---
             strText = Right(strText, intHalfLen + 1)
 
             ' --- Remove all but one digit ---
-            strZ2 = Right(strText, intHalfLen)
+            strSecondHalf = Right(strText, intHalfLen)
 
             ' --- Remove all but one digit ---
             strText = Left(strText, 1)
-            strZ1 = strText
+            strMiddle = strText
 
             ' --- Combine final string ---
-            string_Split = strZ2 & strZ1 & strZ
+            string_Split = strSecondHalf & strMiddle & strFirstHalf
         Else
             ' --- Even ---
             ' --- Remove left digits ---
-            strZ = Left(strText, intHalfLen)
+            strFirstHalf = Left(strText, intHalfLen)
 
             ' --- Remove all but the half columns's characters ---
-            strZ2 = Right(strText, Len(strText) - Len(strZ))
+            strSecondHalf = Right(strText, Len(strText) - Len(strFirstHalf))
 
             ' --- Combine final string ---
-            string_Split = strZ2 & strZ
+            string_Split = strSecondHalf & strFirstHalf
         End If
     End Function
 
@@ -157,25 +157,25 @@ Public Function String_Clean(ByVal strString As String) As String
         '## Returns: Text
 
         Dim c As Integer
-        Dim Z As String
-        Dim Z2 As String
+        Dim strChar As String
+        Dim strSwitched As String
 
         For c = 1 To Len(strText)
             ' --- Prepare data ---
-            Z = Mid(strText, c, 1)
+            strChar = Mid(strText, c, 1)
 
             ' Only ASCII a to z and A to Z flip, and all other characters stay as they are. The
             ' two cases are 32 codes apart, so "a" (97) becomes "A" (65).
-            If (Asc(Z) >= 97 And Asc(Z) <= 122) Then
-                Z2 = Chr(Asc(Z) - 32)
-            ElseIf (Asc(Z) >= 65 And Asc(Z) <= 90) Then
-                Z2 = Chr(Asc(Z) + 32)
+            If (Asc(strChar) >= 97 And Asc(strChar) <= 122) Then
+                strSwitched = Chr(Asc(strChar) - 32)
+            ElseIf (Asc(strChar) >= 65 And Asc(strChar) <= 90) Then
+                strSwitched = Chr(Asc(strChar) + 32)
             Else
-                Z2 = Z
+                strSwitched = strChar
             End If
 
             ' Replaces one character in the local copy, so the length never changes.
-            Mid(strText, c, 1) = Z2
+            Mid(strText, c, 1) = strSwitched
         Next c
 
         ' --- Finished switching cases ---

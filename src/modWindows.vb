@@ -36,12 +36,12 @@ Module modWindows
         'Shows The Users Internet Connection State.(Regardless If the internet is even connected or not.)
         'Uses True/False
 
-        Dim x As Boolean 'Varriable For information recived from GetInternetConnectedState
-        Dim y As Integer
-        ' y receives the connection-type flags but is ignored; only the return value decides the
-        ' result.
-        x = InternetGetConnectedState(y, 0) 'Gets the information from GetInternetConnectedState & passes it to x.
-        If x = True Then windows_isNetConnected = True Else windows_isNetConnected = False
+        Dim bConnected As Boolean 'Varriable For information recived from GetInternetConnectedState
+        Dim intFlags As Integer
+        ' intFlags receives the connection-type flags but is ignored; only the return value decides
+        ' the result.
+        bConnected = InternetGetConnectedState(intFlags, 0) 'Gets the information from GetInternetConnectedState & passes it to bConnected.
+        If bConnected = True Then windows_isNetConnected = True Else windows_isNetConnected = False
     End Function
 
     Function windows_getCurrentUsername() As String
