@@ -306,7 +306,7 @@ Partial Public Class FrmMain
 #Region "String Builder"
     Public Sub wndBuildFromRandom()
         Dim intLetters, intGroupSize, intNumberofPasswords, intNumbers As Integer
-        Dim intLettersToDraw, intNumbersToDraw, intClearBefore, intPrevious, intNumberofGroups As Integer
+        Dim intLettersToDraw, intNumbersToDraw, intFirstAdded, intPrevious, intNumberofGroups As Integer
         Dim intRandomNumber, intGroupLength, n As Integer
         Dim intTries As Integer
         Dim strPassword, strChars, strNumbers As String
@@ -412,9 +412,9 @@ Partial Public Class FrmMain
 
             If chkClearPasswords.Checked = True Then
                 wndPasswords.clstPasswords.Items.Clear()
-                intClearBefore = 0
+                intFirstAdded = 0
             Else
-                intClearBefore = wndPasswords.clstPasswords.Items.Count
+                intFirstAdded = wndPasswords.clstPasswords.Items.Count
             End If
 
             intLettersToDraw = intLetters * 6
@@ -499,7 +499,7 @@ loop4:
                 pbProgress.Value = a
                 sblStatus.Text = "Status:  " & CType(a, String) & " password(s) created."
             Next
-            wndPasswords.clstPasswords.SelectedIndex = intClearBefore
+            wndPasswords.clstPasswords.SelectedIndex = intFirstAdded
 
             If chkShowPasswords.Checked = True Then
                 wndPasswords.ShowDialog()
@@ -515,7 +515,7 @@ loop4:
 
     Public Sub wndBuildFromSettings()
         Dim x, intCount, intNumberofPasswords As Integer
-        Dim intRandomNumber, intPrevious, intClearBefore As Integer
+        Dim intRandomNumber, intPrevious, intFirstAdded As Integer
         Dim intTries As Integer
         Dim strPassword, strError As String
         Dim intLowestCode, intHighestCode As Integer
@@ -580,9 +580,9 @@ loop4:
 
         If chkClearPasswords.Checked = True Then
             wndPasswords.clstPasswords.Items.Clear()
-            intClearBefore = 0
+            intFirstAdded = 0
         Else
-            intClearBefore = wndPasswords.clstPasswords.Items.Count
+            intFirstAdded = wndPasswords.clstPasswords.Items.Count
         End If
 
         intPrevious = 0
@@ -636,7 +636,7 @@ loop1:
                 pbProgress.Value = intCount
                 sblStatus.Text = "Status:  " & CType(intCount, String) & " password(s) created."
             Next
-            wndPasswords.clstPasswords.SelectedIndex = intClearBefore
+            wndPasswords.clstPasswords.SelectedIndex = intFirstAdded
 
             If chkShowPasswords.Checked = True Then
                 wndPasswords.ShowDialog()

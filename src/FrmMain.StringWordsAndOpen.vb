@@ -17,7 +17,7 @@ Partial Public Class FrmMain
         Dim bCanContinue As Boolean = True
 
         Dim intRejected As Integer
-        Dim intClearBefore As Integer
+        Dim intFirstAdded As Integer
         Dim intPreviousLetter As Integer
         Dim intX As Integer
         Dim intNumberofChars As Integer
@@ -175,16 +175,16 @@ Partial Public Class FrmMain
             pbProgress.Minimum = 0
             pbProgress.Enabled = True
 
-            ' intClearBefore is the index of the first password this run adds; it is used to
+            ' intFirstAdded is the index of the first password this run adds; it is used to
             ' select that entry when generation ends.
             If chkClearPasswords.Checked = True Then
 
                 wndPasswords.clstPasswords.Items.Clear()
-                intClearBefore = 0
+                intFirstAdded = 0
 
             Else
 
-                intClearBefore = wndPasswords.clstPasswords.Items.Count
+                intFirstAdded = wndPasswords.clstPasswords.Items.Count
 
             End If
 
@@ -380,7 +380,7 @@ CreateNewPassword:
             Next intCount
 
             ' Selects the first password added by this run.
-            wndPasswords.clstPasswords.SelectedIndex = intClearBefore
+            wndPasswords.clstPasswords.SelectedIndex = intFirstAdded
 
             If chkShowPasswords.Checked = True Then wndPasswords.ShowDialog()
 
@@ -410,7 +410,7 @@ CreateNewPassword:
 #Region " Variables "
 
         Dim intCreate As Integer
-        Dim intClearBefore As Integer
+        Dim intFirstAdded As Integer
         Dim intUse As Integer
         Dim intNumberofPasswords As Integer
         Dim intPreviousLetter As Integer
@@ -550,11 +550,11 @@ CreateNewPassword:
             If chkClearPasswords.Checked = True Then
 
                 wndPasswords.clstPasswords.Items.Clear()
-                intClearBefore = 0
+                intFirstAdded = 0
 
             Else
 
-                intClearBefore = wndPasswords.clstPasswords.Items.Count
+                intFirstAdded = wndPasswords.clstPasswords.Items.Count
 
             End If
 
@@ -687,7 +687,7 @@ CreateNewPassword:
             Next intCreate
 
             ' Selects the first password added by this run.
-            wndPasswords.clstPasswords.SelectedIndex = intClearBefore
+            wndPasswords.clstPasswords.SelectedIndex = intFirstAdded
 
             If chkShowPasswords.Checked = True Then wndPasswords.ShowDialog()
 
